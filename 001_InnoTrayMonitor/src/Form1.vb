@@ -69,10 +69,10 @@ Public Class Form1
     Private Sub write_log(ByVal message As String)
         Dim log As StreamWriter
 
-        If Not File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\LORVODOR Software\MinoLin\Monitor.LOG") Then
-            log = New StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\LORVODOR Software\MinoLin\Monitor.LOG", False)
+        If Not File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\CES Software\MinoLin\Monitor.LOG") Then
+            log = New StreamWriter(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\CES Software\MinoLin\Monitor.LOG", False)
         Else
-            log = File.AppendText(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\LORVODOR Software\MinoLin\Monitor.LOG")
+            log = File.AppendText(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\CES Software\MinoLin\Monitor.LOG")
         End If
         log.Write(DateTime.Now & " - " & message & vbCrLf)
         log.Close()

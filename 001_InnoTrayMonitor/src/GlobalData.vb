@@ -13,28 +13,28 @@ Module GlobalData
 
         ' Parents are created before children. The Logs folder must exist for the log checks and
         ' writes.
-        If Not Directory.Exists(GlobalDataPath & "\LORVODOR Software") Then
-            Directory.CreateDirectory(GlobalDataPath & "\LORVODOR Software")
+        If Not Directory.Exists(GlobalDataPath & "\CES Software") Then
+            Directory.CreateDirectory(GlobalDataPath & "\CES Software")
         End If
 
-        If Not Directory.Exists(GlobalDataPath & "\LORVODOR Software\MinoLin") Then
-            Directory.CreateDirectory(GlobalDataPath & "\LORVODOR Software\MinoLin")
+        If Not Directory.Exists(GlobalDataPath & "\CES Software\MinoLin") Then
+            Directory.CreateDirectory(GlobalDataPath & "\CES Software\MinoLin")
         End If
 
-        If Not Directory.Exists(GlobalDataPath & "\LORVODOR Software\MinoLin\Logs") Then
-            Directory.CreateDirectory(GlobalDataPath & "\LORVODOR Software\MinoLin\Logs")
+        If Not Directory.Exists(GlobalDataPath & "\CES Software\MinoLin\Logs") Then
+            Directory.CreateDirectory(GlobalDataPath & "\CES Software\MinoLin\Logs")
         End If
 
-        If Not Directory.Exists(GlobalDataPath & "\LORVODOR Software\MinoLin\Failed") Then
-            Directory.CreateDirectory(GlobalDataPath & "\LORVODOR Software\MinoLin\Failed")
+        If Not Directory.Exists(GlobalDataPath & "\CES Software\MinoLin\Failed") Then
+            Directory.CreateDirectory(GlobalDataPath & "\CES Software\MinoLin\Failed")
         End If
 
-        If Not Directory.Exists(GlobalDataPath & "\LORVODOR Software\MinoLin\Complete") Then
-            Directory.CreateDirectory(GlobalDataPath & "\LORVODOR Software\MinoLin\Complete")
+        If Not Directory.Exists(GlobalDataPath & "\CES Software\MinoLin\Complete") Then
+            Directory.CreateDirectory(GlobalDataPath & "\CES Software\MinoLin\Complete")
         End If
 
         ' Narrowed only after the folders exist. Callers append "\Logs\" and a file name to this.
-        GlobalDataPath = GlobalDataPath & "\LORVODOR Software\MinoLin"
+        GlobalDataPath = GlobalDataPath & "\CES Software\MinoLin"
 
     End Sub
 End Module

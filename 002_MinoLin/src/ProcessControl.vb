@@ -25,13 +25,13 @@ Module ProcessControl
     ''' </summary>
     Public Sub Start_Process()
 
-        If Is_Process_Running("BeltarixTrayMonitor") = True Then
+        If Is_Process_Running("InnoTrayMonitor") = True Then
             Log.Write_Log("Monitor Process Detected")
         Else
             Log.Write_Log("Monitor Process NOT Detected")
-            If System.IO.File.Exists(Application.StartupPath & "\BeltarixTrayMonitor.exe") Then
+            If System.IO.File.Exists(Application.StartupPath & "\InnoTrayMonitor.exe") Then
                 Log.Write_Log("Monitor Appication Detected")
-                System.Diagnostics.Process.Start(Application.StartupPath & "\BeltarixTrayMonitor.exe")
+                System.Diagnostics.Process.Start(Application.StartupPath & "\InnoTrayMonitor.exe")
                 Log.Write_Log("Monitor Appication Started")
             Else
                 Log.Write_Log("Monitor Appication NOT Detected")

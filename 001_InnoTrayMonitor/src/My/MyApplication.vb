@@ -10,7 +10,7 @@ Namespace My
         ''' fails silently.
         ''' </summary>
         Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
-            Dim GlobalDataPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\LORVODOR Software\MinoLin\MonitorException.log"
+            Dim GlobalDataPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.CommonApplicationData) & "\CES Software\MinoLin\MonitorException.log"
             Dim version As String = "Version " & My.Application.Info.Version.Major.ToString & "." & My.Application.Info.Version.Major.ToString & "." & My.Application.Info.Version.Minor.ToString & "." & My.Application.Info.Version.Build.ToString & "." & My.Application.Info.Version.MinorRevision.ToString & " "
 
             ' Any failure here is swallowed so the handler cannot raise a second exception.
