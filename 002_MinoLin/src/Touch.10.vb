@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' Holds the prepared OLE DB commands that find, insert, update and clear the rows of the `button`
 ''' and `chargesheetbuttons` tables.
 ''' </summary>
-Module Touch
+Partial Module Touch
     ''' <summary>
     ''' Must be assigned before either Init sub runs, because each command stores the connection it
     ''' was given. Assigning a new connection here later does not reach commands that already exist.
@@ -110,6 +110,99 @@ Module Touch
         cmdButtonInsert.Parameters.Add(New OleDbParameter("ntype", OleDbType.Numeric, 0, ParameterDirection.Input, CType(1, Byte), CType(0, Byte), "ntype", DataRowVersion.Current, False, Nothing))
 
     End Sub
+
+    ''' <summary>
+    ''' Writes one Touch_Button row, matched on the pair of button number and page number: update
+    ''' when found, else insert. Each write is tried up to 20 times. Returns False after logging a
+    ''' failed find or write.
+    ''' </summary>
+    Public Function Process_Button_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+        Dim cnt As Integer
+        Dim retries As Integer = 20
+
+        cmdButtonFind.Parameters("nbuttonno").Value = dr("nbuttonno")
+        cmdButtonFind.Parameters("npageno").Value = dr("npageno")
+        Try
+            cnt = cmdButtonFind.ExecuteScalar()
+        Catch ex As Exception
+            Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+            Return False
+        End Try
+
+        Do
+            If cnt > 0 Then
+                Try
+                    cmdButtonUpdate.Parameters("info").Value = "" & dr("info")
+                    cmdButtonUpdate.Parameters("forecolour").Value = dr("forecolour")
+                    cmdButtonUpdate.Parameters("backcolour").Value = dr("backcolour")
+                    cmdButtonUpdate.Parameters("line1").Value = "" & dr("line1")
+                    cmdButtonUpdate.Parameters("line2").Value = "" & dr("line2")
+                    cmdButtonUpdate.Parameters("line3").Value = "" & dr("line3")
+                    cmdButtonUpdate.Parameters("font").Value = "" & dr("font")
+                    cmdButtonUpdate.Parameters("size").Value = dr("size")
+                    cmdButtonUpdate.Parameters("bold").Value = dr("bold")
+                    cmdButtonUpdate.Parameters("italic").Value = dr("italic")
+                    cmdButtonUpdate.Parameters("height").Value = dr("height")
+                    cmdButtonUpdate.Parameters("width").Value = dr("width")
+                    cmdButtonUpdate.Parameters("visible").Value = dr("visible")
+                    cmdButtonUpdate.Parameters("photo").Value = "" & dr("photo")
+                    cmdButtonUpdate.Parameters("password").Value = "" & dr("password")
+                    cmdButtonUpdate.Parameters("nbuttonw").Value = dr("nbuttonw")
+                    cmdButtonUpdate.Parameters("nbuttonh").Value = dr("nbuttonh")
+                    cmdButtonUpdate.Parameters("mterminals").Value = "" & dr("mterminals")
+                    cmdButtonUpdate.Parameters("lactive").Value = dr("lactive")
+                    cmdButtonUpdate.Parameters("dupdated").Value = dr("dupdated")
+                    cmdButtonUpdate.Parameters("ctheme").Value = "" & dr("ctheme")
+                    cmdButtonUpdate.Parameters("ntype").Value = dr("ntype")
+                    cmdButtonUpdate.Parameters("nbuttonno").Value = dr("nbuttonno")
+                    cmdButtonUpdate.Parameters("npageno").Value = dr("npageno")
+                    cmdButtonUpdate.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+            Else
+                Try
+                    cmdButtonInsert.Parameters("info").Value = "" & dr("info")
+                    cmdButtonInsert.Parameters("forecolour").Value = dr("forecolour")
+                    cmdButtonInsert.Parameters("backcolour").Value = dr("backcolour")
+                    cmdButtonInsert.Parameters("line1").Value = "" & dr("line1")
+                    cmdButtonInsert.Parameters("line2").Value = "" & dr("line2")
+                    cmdButtonInsert.Parameters("line3").Value = "" & dr("line3")
+                    cmdButtonInsert.Parameters("font").Value = "" & dr("font")
+                    cmdButtonInsert.Parameters("size").Value = dr("size")
+                    cmdButtonInsert.Parameters("bold").Value = dr("bold")
+                    cmdButtonInsert.Parameters("italic").Value = dr("italic")
+                    cmdButtonInsert.Parameters("height").Value = dr("height")
+                    cmdButtonInsert.Parameters("width").Value = dr("width")
+                    cmdButtonInsert.Parameters("visible").Value = dr("visible")
+                    cmdButtonInsert.Parameters("photo").Value = "" & dr("photo")
+                    cmdButtonInsert.Parameters("password").Value = "" & dr("password")
+                    cmdButtonInsert.Parameters("nbuttonno").Value = dr("nbuttonno")
+                    cmdButtonInsert.Parameters("npageno").Value = dr("npageno")
+                    cmdButtonInsert.Parameters("nbuttonw").Value = dr("nbuttonw")
+                    cmdButtonInsert.Parameters("nbuttonh").Value = dr("nbuttonh")
+                    cmdButtonInsert.Parameters("mterminals").Value = "" & dr("mterminals")
+                    cmdButtonInsert.Parameters("lactive").Value = dr("lactive")
+                    cmdButtonInsert.Parameters("dupdated").Value = dr("dupdated")
+                    cmdButtonInsert.Parameters("ctheme").Value = "" & dr("ctheme")
+                    cmdButtonInsert.Parameters("ntype").Value = dr("ntype")
+                    cmdButtonInsert.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+            End If
+            Exit Do
+        Loop
+        Return True
+    End Function
     ''' <summary>
     ''' Private command fields for the charge-sheet buttons; they stay Nothing until
     ''' Init_Charge_Commands runs.

@@ -137,4 +137,120 @@ Partial Module Touch
         cmdMixMatchFind.Parameters.Add("cuniqueid", OleDbType.Char, 0)
     End Sub
 
+    ''' <summary>
+    ''' Writes one Touch_MixMatch offer, matched on its upper-cased unique id: update when found,
+    ''' else insert. Each write is tried up to 20 times. Returns False after logging a failed find or
+    ''' write.
+    ''' </summary>
+    Public Function Process_MixMatch_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+        Dim cnt As Integer
+        Dim retries As Integer = 20
+
+        cmdMixMatchFind.Parameters("cuniqueid").Value = UCase(dr("cuniqueid"))
+        Try
+            cnt = cmdMixMatchFind.ExecuteScalar()
+        Catch ex As Exception
+            Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+            Return False
+        End Try
+
+        Do
+            If cnt > 0 Then
+                Try
+                    cmdMixMatchUpdate.Parameters("ntype").Value = dr("ntype")
+                    cmdMixMatchUpdate.Parameters("cdesc").Value = "" & dr("cdesc")
+                    cmdMixMatchUpdate.Parameters("nfixedam").Value = dr("nfixedam")
+                    cmdMixMatchUpdate.Parameters("namoff").Value = dr("namoff")
+                    cmdMixMatchUpdate.Parameters("namdisc").Value = dr("namdisc")
+                    cmdMixMatchUpdate.Parameters("lfree").Value = dr("lfree")
+                    cmdMixMatchUpdate.Parameters("nunique").Value = dr("nunique")
+                    cmdMixMatchUpdate.Parameters("dstartdate").Value = dr("dstartdate")
+                    cmdMixMatchUpdate.Parameters("denddate").Value = dr("denddate")
+                    cmdMixMatchUpdate.Parameters("cstarttime").Value = "" & dr("cstarttime")
+                    cmdMixMatchUpdate.Parameters("cendtime").Value = "" & dr("cendtime")
+                    cmdMixMatchUpdate.Parameters("lonstop").Value = dr("lonstop")
+                    cmdMixMatchUpdate.Parameters("mgroup1").Value = "" & dr("mgroup1")
+                    cmdMixMatchUpdate.Parameters("mgroup2").Value = "" & dr("mgroup2")
+                    cmdMixMatchUpdate.Parameters("mgroup3").Value = "" & dr("mgroup3")
+                    cmdMixMatchUpdate.Parameters("mgroup4").Value = "" & dr("mgroup4")
+                    cmdMixMatchUpdate.Parameters("mgroup5").Value = "" & dr("mgroup5")
+                    cmdMixMatchUpdate.Parameters("nqty1").Value = dr("nqty1")
+                    cmdMixMatchUpdate.Parameters("nqty2").Value = dr("nqty2")
+                    cmdMixMatchUpdate.Parameters("nqty3").Value = dr("nqty3")
+                    cmdMixMatchUpdate.Parameters("nqty4").Value = dr("nqty4")
+                    cmdMixMatchUpdate.Parameters("nqty5").Value = dr("nqty5")
+                    cmdMixMatchUpdate.Parameters("lunique1").Value = dr("lunique1")
+                    cmdMixMatchUpdate.Parameters("lunique2").Value = dr("lunique2")
+                    cmdMixMatchUpdate.Parameters("lunique3").Value = dr("lunique3")
+                    cmdMixMatchUpdate.Parameters("lunique4").Value = dr("lunique4")
+                    cmdMixMatchUpdate.Parameters("lunique5").Value = dr("lunique5")
+                    cmdMixMatchUpdate.Parameters("lmonday").Value = dr("lmonday")
+                    cmdMixMatchUpdate.Parameters("ltuesday").Value = dr("ltuesday")
+                    cmdMixMatchUpdate.Parameters("lwednesday").Value = dr("lwednesday")
+                    cmdMixMatchUpdate.Parameters("lthursday").Value = dr("lthursday")
+                    cmdMixMatchUpdate.Parameters("lfriday").Value = dr("lfriday")
+                    cmdMixMatchUpdate.Parameters("lsaturday").Value = dr("lsaturday")
+                    cmdMixMatchUpdate.Parameters("lsunday").Value = dr("lsunday")
+                    cmdMixMatchUpdate.Parameters("npriority").Value = dr("npriority")
+                    cmdMixMatchUpdate.Parameters("cuniqueid").Value = UCase(dr("cuniqueid"))
+                    cmdMixMatchUpdate.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+            Else
+                Try
+                    cmdMixMatchInsert.Parameters("cuniqueid").Value = UCase(dr("cuniqueid"))
+                    cmdMixMatchInsert.Parameters("ntype").Value = dr("ntype")
+                    cmdMixMatchInsert.Parameters("cdesc").Value = "" & dr("cdesc")
+                    cmdMixMatchInsert.Parameters("nfixedam").Value = dr("nfixedam")
+                    cmdMixMatchInsert.Parameters("namoff").Value = dr("namoff")
+                    cmdMixMatchInsert.Parameters("namdisc").Value = dr("namdisc")
+                    cmdMixMatchInsert.Parameters("lfree").Value = dr("lfree")
+                    cmdMixMatchInsert.Parameters("nunique").Value = dr("nunique")
+                    cmdMixMatchInsert.Parameters("dstartdate").Value = dr("dstartdate")
+                    cmdMixMatchInsert.Parameters("denddate").Value = dr("denddate")
+                    cmdMixMatchInsert.Parameters("cstarttime").Value = "" & dr("cstarttime")
+                    cmdMixMatchInsert.Parameters("cendtime").Value = "" & dr("cendtime")
+                    cmdMixMatchInsert.Parameters("lonstop").Value = dr("lonstop")
+                    cmdMixMatchInsert.Parameters("mgroup1").Value = "" & dr("mgroup1")
+                    cmdMixMatchInsert.Parameters("mgroup2").Value = "" & dr("mgroup2")
+                    cmdMixMatchInsert.Parameters("mgroup3").Value = "" & dr("mgroup3")
+                    cmdMixMatchInsert.Parameters("mgroup4").Value = "" & dr("mgroup4")
+                    cmdMixMatchInsert.Parameters("mgroup5").Value = "" & dr("mgroup5")
+                    cmdMixMatchInsert.Parameters("nqty1").Value = dr("nqty1")
+                    cmdMixMatchInsert.Parameters("nqty2").Value = dr("nqty2")
+                    cmdMixMatchInsert.Parameters("nqty3").Value = dr("nqty3")
+                    cmdMixMatchInsert.Parameters("nqty4").Value = dr("nqty4")
+                    cmdMixMatchInsert.Parameters("nqty5").Value = dr("nqty5")
+                    cmdMixMatchInsert.Parameters("lunique1").Value = dr("lunique1")
+                    cmdMixMatchInsert.Parameters("lunique2").Value = dr("lunique2")
+                    cmdMixMatchInsert.Parameters("lunique3").Value = dr("lunique3")
+                    cmdMixMatchInsert.Parameters("lunique4").Value = dr("lunique4")
+                    cmdMixMatchInsert.Parameters("lunique5").Value = dr("lunique5")
+                    cmdMixMatchInsert.Parameters("lmonday").Value = dr("lmonday")
+                    cmdMixMatchInsert.Parameters("ltuesday").Value = dr("ltuesday")
+                    cmdMixMatchInsert.Parameters("lwednesday").Value = dr("lwednesday")
+                    cmdMixMatchInsert.Parameters("lthursday").Value = dr("lthursday")
+                    cmdMixMatchInsert.Parameters("lfriday").Value = dr("lfriday")
+                    cmdMixMatchInsert.Parameters("lsaturday").Value = dr("lsaturday")
+                    cmdMixMatchInsert.Parameters("lsunday").Value = dr("lsunday")
+                    cmdMixMatchInsert.Parameters("npriority").Value = dr("npriority")
+                    cmdMixMatchInsert.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+            End If
+            Exit Do
+        Loop
+        Return True
+    End Function
+
 End Module

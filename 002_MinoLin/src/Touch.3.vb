@@ -151,4 +151,142 @@ Partial Module Touch
         cmdDepartmentInsert.Parameters.Add(New System.Data.OleDb.OleDbParameter("dtlastedit", OleDb.OleDbType.DBTimeStamp, 0, System.Data.ParameterDirection.Input, 0, 0, "dtlastedit", System.Data.DataRowVersion.Current, False, Nothing))
     End Sub
 
+    ''' <summary>
+    ''' Writes one imported department row the way Process_Supplier_Record writes a supplier: update
+    ''' by unique code, else update by ID, else insert. The row carries Prog_Department, Touch_Department
+    ''' and the department's group ID as GroupID. Returns True once a write succeeds and False after
+    ''' logging a failure; rownum is used only in log messages.
+    ''' </summary>
+    Public Function Process_Department_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+
+        Dim department As Integer, cnt As Integer
+        cmdDepartmentFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+        ' One budget of 20 attempts is shared by the three write branches.
+        cnt = 20
+        Try
+            department = cmdDepartmentFind.ExecuteScalar()
+        Catch ex As Exception
+            Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+            Return False
+        End Try
+        Do While True
+            If department > 0 Then
+                Try
+                    cmdDepartmentUpdate.Parameters("id").Value = dr("ID")
+                    cmdDepartmentUpdate.Parameters("desc").Value = Encode_String("" & dr("Description"), 20)
+                    cmdDepartmentUpdate.Parameters("lalo").Value = dr("Lalo")
+                    cmdDepartmentUpdate.Parameters("halo").Value = dr("Halo")
+                    cmdDepartmentUpdate.Parameters("maxdisc").Value = dr("Maxdisc")
+                    cmdDepartmentUpdate.Parameters("group").Value = dr("GroupID")
+                    cmdDepartmentUpdate.Parameters("exp_code").Value = "" & dr("Exp_code")
+                    cmdDepartmentUpdate.Parameters("isagedept").Value = dr("Isagedept")
+                    cmdDepartmentUpdate.Parameters("imainstay").Value = dr("Imainstay")
+                    cmdDepartmentUpdate.Parameters("lwavesoft").Value = dr("Lwavesoft")
+                    cmdDepartmentUpdate.Parameters("nwsfcolour").Value = dr("Nwsfcolour")
+                    cmdDepartmentUpdate.Parameters("nwsbcolour").Value = dr("Nwsbcolour")
+                    cmdDepartmentUpdate.Parameters("nsequence").Value = dr("Nsequence")
+                    cmdDepartmentUpdate.Parameters("lwsconsol").Value = dr("Lwsconsol")
+                    cmdDepartmentUpdate.Parameters("ctheme").Value = "" & dr("Ctheme")
+                    cmdDepartmentUpdate.Parameters("nthfcolour").Value = dr("Nthfcolour")
+                    cmdDepartmentUpdate.Parameters("nthbcolour").Value = dr("Nthbcolour")
+                    cmdDepartmentUpdate.Parameters("nlabwaredp").Value = dr("Nlabwaredp")
+                    cmdDepartmentUpdate.Parameters("nloyalty").Value = dr("Nloyalty")
+                    cmdDepartmentUpdate.Parameters("ldefault").Value = dr("Ldefault")
+                    cmdDepartmentUpdate.Parameters("dtlastedit").Value = Date.Now
+                    cmdDepartmentUpdate.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdDepartmentUpdate.ExecuteScalar()
+                Catch ex As Exception
+                    System.Windows.Forms.Application.DoEvents()
+                    cnt -= 1
+                    If cnt > 0 Then
+                        Continue Do
+                    End If
+                    Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            End If
+            cmdDepartmentFindID.Parameters("id").Value = UCase(dr("ID"))
+            Try
+                department = cmdDepartmentFindID.ExecuteScalar()
+            Catch ex As Exception
+                Write_Log("Failed to execute find ID command for row " & rownum.ToString & " error=" & ex.Message)
+                Return False
+            End Try
+            ' Matched by ID, so the stored unique code is replaced by the imported one.
+            If department > 0 Then
+                Try
+                    cmdDepartmentUpdateID.Parameters("desc").Value = Encode_String("" & dr("Description"), 20)
+                    cmdDepartmentUpdateID.Parameters("lalo").Value = dr("Lalo")
+                    cmdDepartmentUpdateID.Parameters("halo").Value = dr("Halo")
+                    cmdDepartmentUpdateID.Parameters("maxdisc").Value = dr("Maxdisc")
+                    cmdDepartmentUpdateID.Parameters("group").Value = dr("GroupID")
+                    cmdDepartmentUpdateID.Parameters("exp_code").Value = "" & dr("Exp_code")
+                    cmdDepartmentUpdateID.Parameters("isagedept").Value = dr("Isagedept")
+                    cmdDepartmentUpdateID.Parameters("imainstay").Value = dr("Imainstay")
+                    cmdDepartmentUpdateID.Parameters("lwavesoft").Value = dr("Lwavesoft")
+                    cmdDepartmentUpdateID.Parameters("nwsfcolour").Value = dr("Nwsfcolour")
+                    cmdDepartmentUpdateID.Parameters("nwsbcolour").Value = dr("Nwsbcolour")
+                    cmdDepartmentUpdateID.Parameters("nsequence").Value = dr("Nsequence")
+                    cmdDepartmentUpdateID.Parameters("lwsconsol").Value = dr("Lwsconsol")
+                    cmdDepartmentUpdateID.Parameters("ctheme").Value = "" & dr("Ctheme")
+                    cmdDepartmentUpdateID.Parameters("nthfcolour").Value = dr("Nthfcolour")
+                    cmdDepartmentUpdateID.Parameters("nthbcolour").Value = dr("Nthbcolour")
+                    cmdDepartmentUpdateID.Parameters("nlabwaredp").Value = dr("Nlabwaredp")
+                    cmdDepartmentUpdateID.Parameters("nloyalty").Value = dr("Nloyalty")
+                    cmdDepartmentUpdateID.Parameters("ldefault").Value = dr("Ldefault")
+                    cmdDepartmentUpdateID.Parameters("dtlastedit").Value = Date.Now
+                    cmdDepartmentUpdateID.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdDepartmentUpdateID.Parameters("id").Value = dr("ID")
+                    cmdDepartmentUpdateID.ExecuteScalar()
+                Catch ex As Exception
+                    System.Windows.Forms.Application.DoEvents()
+                    cnt -= 1
+                    If cnt > 0 Then
+                        Continue Do
+                    End If
+                    Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            End If
+            ' Neither lookup matched. A failed insert retries from the top, so the ID lookup runs again.
+            Try
+                cmdDepartmentInsert.Parameters("id").Value = dr("ID")
+                cmdDepartmentInsert.Parameters("desc").Value = Encode_String("" & dr("Description"), 20)
+                cmdDepartmentInsert.Parameters("lalo").Value = dr("Lalo")
+                cmdDepartmentInsert.Parameters("halo").Value = dr("Halo")
+                cmdDepartmentInsert.Parameters("maxdisc").Value = dr("Maxdisc")
+                cmdDepartmentInsert.Parameters("group").Value = dr("GroupID")
+                cmdDepartmentInsert.Parameters("exp_code").Value = "" & dr("Exp_code")
+                cmdDepartmentInsert.Parameters("isagedept").Value = dr("Isagedept")
+                cmdDepartmentInsert.Parameters("imainstay").Value = dr("Imainstay")
+                cmdDepartmentInsert.Parameters("lwavesoft").Value = dr("Lwavesoft")
+                cmdDepartmentInsert.Parameters("nwsfcolour").Value = dr("Nwsfcolour")
+                cmdDepartmentInsert.Parameters("nwsbcolour").Value = dr("Nwsbcolour")
+                cmdDepartmentInsert.Parameters("nsequence").Value = dr("Nsequence")
+                cmdDepartmentInsert.Parameters("lwsconsol").Value = dr("Lwsconsol")
+                cmdDepartmentInsert.Parameters("ctheme").Value = "" & dr("Ctheme")
+                cmdDepartmentInsert.Parameters("nthfcolour").Value = dr("Nthfcolour")
+                cmdDepartmentInsert.Parameters("nthbcolour").Value = dr("Nthbcolour")
+                cmdDepartmentInsert.Parameters("nlabwaredp").Value = dr("Nlabwaredp")
+                cmdDepartmentInsert.Parameters("nloyalty").Value = dr("Nloyalty")
+                cmdDepartmentInsert.Parameters("ldefault").Value = dr("Ldefault")
+                cmdDepartmentInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                cmdDepartmentInsert.Parameters("dtlastedit").Value = Date.Now
+                cmdDepartmentInsert.ExecuteScalar()
+            Catch ex As Exception
+                System.Windows.Forms.Application.DoEvents()
+                cnt -= 1
+                If cnt > 0 Then
+                    Continue Do
+                End If
+                Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+                Return False
+            End Try
+            Exit Do
+        Loop
+        Return True
+    End Function
+
 End Module

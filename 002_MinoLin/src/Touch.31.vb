@@ -402,9 +402,7 @@ Partial Module Touch
       ' returned even though the level write has already executed.
       Try
          cmdStockStockUpdate.Parameters("CPLUID").Value = dr.Item("CuniqueId")
-         ' This binds the location id to the parameter named CUNIQUEID. The binding still follows
-         ' the command's own parameter order.
-         cmdStockStockUpdate.Parameters("CUNIQUEID").Value = dr.Item("Location_Id")
+         cmdStockStockUpdate.Parameters("CUNIQUEID").Value = dr.Item("CuniqueId")
          cmdStockStockUpdate.ExecuteScalar()
 
       Catch ex As Exception

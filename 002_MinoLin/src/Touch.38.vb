@@ -355,4 +355,111 @@ Retry:
         Next
     End Sub
 
+    ''' <summary>
+    ''' Reads one IS*.dbf sales file from the live feed folder into GlobalData.LocalCopy, for the till
+    ''' that Identify_Till has just matched (m_strBeltarixTillCode, BranchCode, TerminalCode). Every
+    ''' line is kept whole in Touch_Allsales. A line with a PLU also becomes a PLU sales record; a line
+    ''' without one gives, for each tender it carries, a transaction record and an operator record
+    ''' whose item number is the tender number. Records the server already holds are skipped.
+    ''' Returns False on the first failure, so that Process_Sales moves the file to Failed and reloads
+    ''' the local copy, which drops the lines added so far.
+    ''' </summary>
+    Public Function Import_Sales_File(ByVal fileName As String) As Boolean
+        Dim cnin As OleDbCommand
+        Dim drin As OleDbDataReader
+        Dim ok As Boolean = True
+        Dim nLines As Integer = 0
+        Dim salesDate As DateTime
+        Dim useTi As Boolean
+        Dim uniqueId As String, recordKey As String, transNo As String, operatorId As String
+        Dim tender As Decimal
+
+        Call Log.Start_KeepAlive()
+        Log.Write_Log("Importing sales file " & fileName)
+
+        If Not Open_Connection_Sales() Then
+            Return False
+        End If
+
+        ' The sales connection's Data Source is the live feed folder, so the file is read as the
+        ' table named after it.
+        cnin = New OleDbCommand("SELECT * FROM `" & Path.GetFileNameWithoutExtension(fileName) & "`", m_connSales)
+
+        Try
+            drin = cnin.ExecuteReader()
+            While ok AndAlso drin.Read()
+                nLines += 1
+                Log.KeepAlive()
+
+                If Not Beltarix.Add_All_Sales_Record(m_strBeltarixTillCode, drin) Then
+                    Log.Write_Log("Failed to store sales line " & nLines.ToString & " of " & fileName)
+                    ok = False
+                    Exit While
+                End If
+
+                ' DTLASTEDIT is the exact time of the line (Ti), while TIME holds only "HH:mm". A
+                ' line without a TIME takes the exact time, as General/SalesDateMode makes every
+                ' line do; a line without a DTLASTEDIT gives its DATE in its place.
+                useTi = Trim("" & drin("TIME")) = ""
+                salesDate = Make_Sales_Date(If(IsDBNull(drin("DTLASTEDIT")), CDate(drin("DATE")), CDate(drin("DTLASTEDIT"))), CDate(drin("DATE")), "" & drin("TIME"), useTi)
+                uniqueId = Trim("" & drin("CUNIQUEID"))
+                transNo = CLng(drin("TRANSNO")).ToString
+                operatorId = Trim("" & drin("OPERATOR"))
+
+                If Trim("" & drin("PLU")) <> "" Then
+                    recordKey = Make_RecordKey_Plu(uniqueId, salesDate)
+                    ' Check_For_Duplicate gives the server's count for the key, or -1 when it cannot
+                    ' be asked; a count above 0 means the line was sent before.
+                    Select Case Beltarix.Check_For_Duplicate(1, recordKey)
+                        Case -1
+                            ok = False
+                        Case 0
+                            ok = Beltarix.Add_Sales_Record(m_strBeltarixTillCode, salesDate, Trim("" & drin("PLU")), drin("QTY"), drin("TOTALPRICE"),
+                                                           Trim("" & drin("DESC")), drin("VATCODE").ToString, drin("REFDREASON"), drin("DISCAMOUNT"), drin("DISCREASON"),
+                                                           drin("MIXAMOUNT"), drin("MIXMATCH"), Trim("" & drin("SERIALNUM")), Trim("" & drin("CMMATCHID")), Trim("" & drin("FREETEXT3")),
+                                                           operatorId, recordKey, transNo, drin("NVOREASON"))
+                    End Select
+                Else
+                    For nTender As Integer = 1 To 12
+                        tender = drin("TENDER" & nTender.ToString)
+                        If tender <> 0 Then
+                            recordKey = Make_RecordKey_TranOp(uniqueId, salesDate, nTender)
+                            Select Case Beltarix.Check_For_Duplicate(2, recordKey)
+                                Case -1
+                                    ok = False
+                                Case 0
+                                    ok = Beltarix.Add_Transaction_Record(m_strBeltarixTillCode, salesDate, nTender, 1, tender, recordKey, transNo)
+                            End Select
+                            If Not ok Then Exit For
+                            Select Case Beltarix.Check_For_Duplicate(0, recordKey)
+                                Case -1
+                                    ok = False
+                                Case 0
+                                    ok = Beltarix.Add_Operator_Record(m_strBeltarixTillCode, salesDate, nTender, 1, tender, operatorId, recordKey, transNo)
+                            End Select
+                            If Not ok Then Exit For
+                        End If
+                    Next
+                End If
+
+                If Not ok Then
+                    Log.Write_Log("Failed to import sales line " & nLines.ToString & " of " & fileName)
+                End If
+            End While
+            drin.Close()
+        Catch ex As Exception
+            Close_Connection_Sales()
+            Log.Write_Log("Unable to read sales file " & fileName & " error=" & ex.Message)
+            Return False
+        End Try
+        Close_Connection_Sales()
+
+        If Not ok Then
+            Return False
+        End If
+
+        Log.Write_Log("Imported sales file " & fileName & " (" & nLines.ToString & " lines)")
+        Return True
+    End Function
+
 End Module

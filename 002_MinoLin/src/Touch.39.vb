@@ -9,7 +9,6 @@ Partial Module Touch
     Private cmdPluVersion As OleDbCommand
     Private cmdTenderVersion As OleDbCommand
     Private cmdOperatorVersion As OleDbCommand
-    Dim m_strInnoTillCode As String
 
     Private Function Identify_Till(ByVal strTill As String) As Boolean
 
@@ -21,7 +20,7 @@ Partial Module Touch
                 ' "5,12,X" matches "005-012". The first match wins, and entries without exactly
                 ' three fields are skipped.
                 If Format(Val(dList(0)), "000") & "-" & Format(Val(dList(1)), "000") = strTill Then
-                    m_strInnoTillCode = dList(2)
+                    m_strBeltarixTillCode = dList(2)
                     BranchCode = CInt(Val(dList(0)))
                     TerminalCode = CInt(Val(dList(1)))
                     Return True
@@ -70,23 +69,23 @@ Partial Module Touch
         If System.IO.File.Exists(GlobalDataPath + "\Complete\" & filename) Then
             System.IO.File.Delete(GlobalDataPath + "\Complete\" & filename)
         End If
-        System.IO.File.Move("C:\Touch\Inno\Livefeed\" & filename, GlobalDataPath + "\Complete\" & filename)
+        System.IO.File.Move("C:\Touch\Beltarix\Livefeed\" & filename, GlobalDataPath + "\Complete\" & filename)
     End Sub
     Private Sub Move_File_To_Failed(filename As String)
         If System.IO.File.Exists(GlobalDataPath + "\Failed\" & filename) Then
             System.IO.File.Delete(GlobalDataPath + "\Failed\" & filename)
         End If
-        System.IO.File.Move("C:\Touch\Inno\Livefeed\" & filename, GlobalDataPath + "\Failed\" & filename)
+        System.IO.File.Move("C:\Touch\Beltarix\Livefeed\" & filename, GlobalDataPath + "\Failed\" & filename)
     End Sub
     Private Sub Copy_File_To_MSM(filename As String)
         ' Copies only when MSMfolder compares greater than "\LIVEFEED" as a string and is not the
         ' live feed folder. If it were the live feed folder, the delete below would remove the
         ' source file before the copy.
-        If Not ((MSMfolder > "\LIVEFEED") And (UCase(MSMfolder) <> "C:\TOUCH\INNO\LIVEFEED")) Then Return
+        If Not ((MSMfolder > "\LIVEFEED") And (UCase(MSMfolder) <> "C:\TOUCH\BELTARIX\LIVEFEED")) Then Return
         If System.IO.File.Exists(MSMfolder & "\" & filename) Then
             System.IO.File.Delete(MSMfolder & "\" & filename)
         End If
-        System.IO.File.Copy("C:\Touch\Inno\Livefeed\" & filename, MSMfolder & "\" & filename)
+        System.IO.File.Copy("C:\Touch\Beltarix\Livefeed\" & filename, MSMfolder & "\" & filename)
 
     End Sub
     Public Function Create_Foxpro_Guid() As String
@@ -101,10 +100,10 @@ Partial Module Touch
         ' feed folder.
         Dim Files() As IO.FileInfo = d.GetFiles("IS*.dbf")
         For Each FileInfo As IO.FileInfo In Files
-            If System.IO.File.Exists("C:\Touch\Inno\Livefeed\" & FileInfo.Name) Then
-                System.IO.File.Delete("C:\Touch\Inno\Livefeed\" & FileInfo.Name)
+            If System.IO.File.Exists("C:\Touch\Beltarix\Livefeed\" & FileInfo.Name) Then
+                System.IO.File.Delete("C:\Touch\Beltarix\Livefeed\" & FileInfo.Name)
             End If
-            System.IO.File.Move(GlobalDataPath + "\Failed\" & FileInfo.Name, "C:\Touch\Inno\Livefeed\" & FileInfo.Name)
+            System.IO.File.Move(GlobalDataPath + "\Failed\" & FileInfo.Name, "C:\Touch\Beltarix\Livefeed\" & FileInfo.Name)
         Next
     End Sub
 
@@ -184,7 +183,7 @@ Partial Module Touch
             ' A False from the import stops reading the remaining rows, but the function still
             ' returns True.
             While EOD_EOF And ok
-                ok = Inno.Import_Eod_Record(drin, tillidx)
+                ok = Beltarix.Import_Eod_Record(drin, tillidx)
                 EOD_EOF = drin.Read
             End While
             drin.Close()
@@ -212,7 +211,7 @@ Partial Module Touch
             drin = cnin.ExecuteReader()
             EOD_EOF = drin.Read
             While EOD_EOF And ok
-                ok = Inno.Import_TAT_Record(drin, tillidx)
+                ok = Beltarix.Import_TAT_Record(drin, tillidx)
                 EOD_EOF = drin.Read
             End While
             drin.Close()

@@ -61,4 +61,98 @@ Partial Module Touch
         cmdGroupInsert.Parameters.Add(New OleDbParameter("dtlastedit", OleDbType.DBTimeStamp, 0, ParameterDirection.Input, CByte(0), CByte(0), "dtlastedit", DataRowVersion.Current, False, Nothing))
     End Sub
 
+    ''' <summary>
+    ''' Writes one imported group row (Prog_Group with Touch_Group): update by unique code, else
+    ''' update by ID, else insert, as Process_Supplier_Record does. Returns True once a write
+    ''' succeeds and False after logging a failure.
+    ''' </summary>
+    Public Function Process_Group_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+
+        Dim found As Integer, cnt As Integer
+        cmdGroupFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+        ' One budget of 20 attempts is shared by the three write branches.
+        cnt = 20
+        Try
+            found = cmdGroupFind.ExecuteScalar()
+        Catch ex As Exception
+            Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+            Return False
+        End Try
+        Do While True
+            If found > 0 Then
+                Try
+                    cmdGroupUpdate.Parameters("id").Value = dr("ID")
+                    cmdGroupUpdate.Parameters("exp_code").Value = "" & dr("Exp_code")
+                    cmdGroupUpdate.Parameters("lnsonostk").Value = dr("Lnsonostk")
+                    cmdGroupUpdate.Parameters("lnorefund").Value = dr("Lnorefund")
+                    cmdGroupUpdate.Parameters("ldefault").Value = dr("Ldefault")
+                    cmdGroupUpdate.Parameters("dtlastedit").Value = Date.Now
+                    cmdGroupUpdate.Parameters("desc").Value = Encode_String("" & dr("Description"), 20)
+                    cmdGroupUpdate.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdGroupUpdate.ExecuteScalar()
+                Catch ex As Exception
+                    System.Windows.Forms.Application.DoEvents()
+                    cnt -= 1
+                    If cnt > 0 Then
+                        Continue Do
+                    End If
+                    Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            End If
+            cmdGroupFindID.Parameters("id").Value = UCase(dr("ID"))
+            Try
+                found = cmdGroupFindID.ExecuteScalar()
+            Catch ex As Exception
+                Write_Log("Failed to execute find ID command for row " & rownum.ToString & " error=" & ex.Message)
+                Return False
+            End Try
+            ' Matched by ID, so the stored unique code is replaced by the imported one.
+            If found > 0 Then
+                Try
+                    cmdGroupUpdateID.Parameters("exp_code").Value = "" & dr("Exp_code")
+                    cmdGroupUpdateID.Parameters("lnsonostk").Value = dr("Lnsonostk")
+                    cmdGroupUpdateID.Parameters("lnorefund").Value = dr("Lnorefund")
+                    cmdGroupUpdateID.Parameters("ldefault").Value = dr("Ldefault")
+                    cmdGroupUpdateID.Parameters("dtlastedit").Value = Date.Now
+                    cmdGroupUpdateID.Parameters("desc").Value = Encode_String("" & dr("Description"), 20)
+                    cmdGroupUpdateID.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdGroupUpdateID.Parameters("id").Value = dr("ID")
+                    cmdGroupUpdateID.ExecuteScalar()
+                Catch ex As Exception
+                    System.Windows.Forms.Application.DoEvents()
+                    cnt -= 1
+                    If cnt > 0 Then
+                        Continue Do
+                    End If
+                    Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            End If
+            Try
+                cmdGroupInsert.Parameters("id").Value = dr("ID")
+                cmdGroupInsert.Parameters("desc").Value = Encode_String("" & dr("Description"), 20)
+                cmdGroupInsert.Parameters("exp_code").Value = "" & dr("Exp_code")
+                cmdGroupInsert.Parameters("lnsonostk").Value = dr("Lnsonostk")
+                cmdGroupInsert.Parameters("lnorefund").Value = dr("Lnorefund")
+                cmdGroupInsert.Parameters("ldefault").Value = dr("Ldefault")
+                cmdGroupInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                cmdGroupInsert.Parameters("dtlastedit").Value = Date.Now
+                cmdGroupInsert.ExecuteScalar()
+            Catch ex As Exception
+                System.Windows.Forms.Application.DoEvents()
+                cnt -= 1
+                If cnt > 0 Then
+                    Continue Do
+                End If
+                Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+                Return False
+            End Try
+            Exit Do
+        Loop
+        Return True
+    End Function
+
 End Module

@@ -233,7 +233,6 @@ Partial Module Touch
         cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("cost", OleDbType.Numeric, 0, ParameterDirection.Input, 11, 2, "cost", DataRowVersion.Current, False, Nothing))
         cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("vatcode", OleDbType.Numeric, 0, ParameterDirection.Input, 1, 0, "vatcode", DataRowVersion.Current, False, Nothing))
         cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("vatrate", OleDbType.Numeric, 0, ParameterDirection.Input, 6, 2, "vatrate", DataRowVersion.Current, False, Nothing))
-        cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("stock", OleDbType.Numeric, 0, ParameterDirection.Input, 11, 4, "stock", DataRowVersion.Current, False, Nothing))
         cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("caseqty", OleDbType.Numeric, 0, ParameterDirection.Input, 8, 0, "caseqty", DataRowVersion.Current, False, Nothing))
         cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("min", OleDbType.Numeric, 0, ParameterDirection.Input, 8, 0, "min", DataRowVersion.Current, False, Nothing))
         cmdPLUUpdateIDV9.Parameters.Add(New OleDbParameter("max", OleDbType.Numeric, 0, ParameterDirection.Input, 8, 0, "max", DataRowVersion.Current, False, Nothing))
@@ -550,5 +549,48 @@ Partial Module Touch
 
 
     End Sub
+
+    ''' <summary>
+    ''' Replaces the whole Stock_PriceLevels table with the rows given: one purge, then one insert
+    ''' per row, each insert tried up to 20 times. Returns False after logging the first failure;
+    ''' the rows inserted before it stay in the table.
+    ''' </summary>
+    Public Function Process_PluPriceLevel_Records(ByVal dt As DataTable) As Boolean
+        Dim rownum As Integer = 1
+        Dim retries As Integer
+
+        Try
+            cmdPriceLevelPurge.ExecuteScalar()
+        Catch ex As Exception
+            Application.DoEvents()
+            Log.Write_Log("Failed to purge price level records error=" & ex.Message)
+            Return False
+        End Try
+
+        For Each dr As DataRow In dt.Rows
+            retries = 20
+            Do
+                Try
+                    cmdPriceLevelInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdPriceLevelInsert.Parameters("cplu").Value = "" & dr("Cplu")
+                    cmdPriceLevelInsert.Parameters("npricelvl").Value = dr("Npricelvl")
+                    cmdPriceLevelInsert.Parameters("nprice").Value = dr("Nprice")
+                    cmdPriceLevelInsert.Parameters("nquantity").Value = dr("Nquantity")
+                    cmdPriceLevelInsert.Parameters("cqtydesc").Value = "" & dr("Cqtydesc")
+                    cmdPriceLevelInsert.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to insert price level row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            Loop
+            rownum += 1
+        Next
+
+        Return True
+    End Function
 
 End Module

@@ -10,7 +10,7 @@ Imports MinoLin.INI_Data_objects
 ''' place between executions, so each caller must set every value before it executes, or it sends
 ''' the previous call's data.
 ''' </summary>
-Module Touch
+Partial Module Touch
 
 #Region "Condiment database"
   
@@ -101,6 +101,87 @@ Module Touch
     ' misplaces values at execution.
     cmdCondimentInsert.Parameters.Add(New OleDbParameter("compulsory", OleDbType.Boolean, 0, ParameterDirection.Input, Byte.MinValue, Byte.MinValue, "compulsory", DataRowVersion.Current, False, Nothing))
   End Sub
+
+  ''' <summary>
+  ''' Writes one Touch_Condiment row, matched on its number: update when found, else insert. Each
+  ''' write is tried up to 20 times. Returns False after logging a failed find or write.
+  ''' </summary>
+  Public Function Process_Condiment_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+    Dim cnt As Integer
+    Dim retries As Integer = 20
+
+    cmdCondimentFind.Parameters("number").Value = dr("Number")
+    Try
+      cnt = cmdCondimentFind.ExecuteScalar()
+    Catch ex As Exception
+      Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+      Return False
+    End Try
+
+    Do
+      If cnt > 0 Then
+        Try
+          cmdCondimentUpdate.Parameters("title").Value = "" & dr("Title")
+          cmdCondimentUpdate.Parameters("option1").Value = "" & dr("Option1")
+          cmdCondimentUpdate.Parameters("option2").Value = "" & dr("Option2")
+          cmdCondimentUpdate.Parameters("option3").Value = "" & dr("Option3")
+          cmdCondimentUpdate.Parameters("option4").Value = "" & dr("Option4")
+          cmdCondimentUpdate.Parameters("option5").Value = "" & dr("Option5")
+          cmdCondimentUpdate.Parameters("option6").Value = "" & dr("Option6")
+          cmdCondimentUpdate.Parameters("option7").Value = "" & dr("Option7")
+          cmdCondimentUpdate.Parameters("option8").Value = "" & dr("Option8")
+          cmdCondimentUpdate.Parameters("option9").Value = "" & dr("Option9")
+          cmdCondimentUpdate.Parameters("option10").Value = "" & dr("Option10")
+          cmdCondimentUpdate.Parameters("option11").Value = "" & dr("Option11")
+          cmdCondimentUpdate.Parameters("option12").Value = "" & dr("Option12")
+          cmdCondimentUpdate.Parameters("option13").Value = "" & dr("Option13")
+          cmdCondimentUpdate.Parameters("option14").Value = "" & dr("Option14")
+          cmdCondimentUpdate.Parameters("option15").Value = "" & dr("Option15")
+          cmdCondimentUpdate.Parameters("option16").Value = "" & dr("Option16")
+          cmdCondimentUpdate.Parameters("compulsory").Value = dr("Compulsory")
+          cmdCondimentUpdate.Parameters("number").Value = dr("Number")
+          cmdCondimentUpdate.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+      Else
+        Try
+          cmdCondimentInsert.Parameters("number").Value = dr("Number")
+          cmdCondimentInsert.Parameters("title").Value = "" & dr("Title")
+          cmdCondimentInsert.Parameters("option1").Value = "" & dr("Option1")
+          cmdCondimentInsert.Parameters("option2").Value = "" & dr("Option2")
+          cmdCondimentInsert.Parameters("option3").Value = "" & dr("Option3")
+          cmdCondimentInsert.Parameters("option4").Value = "" & dr("Option4")
+          cmdCondimentInsert.Parameters("option5").Value = "" & dr("Option5")
+          cmdCondimentInsert.Parameters("option6").Value = "" & dr("Option6")
+          cmdCondimentInsert.Parameters("option7").Value = "" & dr("Option7")
+          cmdCondimentInsert.Parameters("option8").Value = "" & dr("Option8")
+          cmdCondimentInsert.Parameters("option9").Value = "" & dr("Option9")
+          cmdCondimentInsert.Parameters("option10").Value = "" & dr("Option10")
+          cmdCondimentInsert.Parameters("option11").Value = "" & dr("Option11")
+          cmdCondimentInsert.Parameters("option12").Value = "" & dr("Option12")
+          cmdCondimentInsert.Parameters("option13").Value = "" & dr("Option13")
+          cmdCondimentInsert.Parameters("option14").Value = "" & dr("Option14")
+          cmdCondimentInsert.Parameters("option15").Value = "" & dr("Option15")
+          cmdCondimentInsert.Parameters("option16").Value = "" & dr("Option16")
+          cmdCondimentInsert.Parameters("compulsory").Value = dr("Compulsory")
+          cmdCondimentInsert.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+      End If
+      Exit Do
+    Loop
+    Return True
+  End Function
 
 #End Region
 
@@ -196,6 +277,113 @@ Module Touch
     cmdQuestionChoicePurge = New OleDbCommand("DELETE FROM `QUESTIONCHOICES`", m_conn)
   End Sub
 
+  ''' <summary>
+  ''' Writes one Touch_Question row, matched on its upper-cased unique id: update when found, else
+  ''' insert. Each write is tried up to 20 times. Returns False after logging a failed find or
+  ''' write.
+  ''' </summary>
+  Public Function Process_Question_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+    Dim cnt As Integer
+    Dim retries As Integer = 20
+
+    cmdQuestionFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+    Try
+      cnt = cmdQuestionFind.ExecuteScalar()
+    Catch ex As Exception
+      Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+      Return False
+    End Try
+
+    Do
+      If cnt > 0 Then
+        Try
+          cmdQuestionUpdate.Parameters("number").Value = dr("Number")
+          cmdQuestionUpdate.Parameters("title").Value = "" & dr("Title")
+          cmdQuestionUpdate.Parameters("question").Value = "" & dr("Question")
+          cmdQuestionUpdate.Parameters("freetext").Value = dr("Freetext")
+          cmdQuestionUpdate.Parameters("type").Value = dr("Type")
+          cmdQuestionUpdate.Parameters("min").Value = dr("Min")
+          cmdQuestionUpdate.Parameters("max").Value = dr("Max")
+          cmdQuestionUpdate.Parameters("unique").Value = dr("Unique")
+          cmdQuestionUpdate.Parameters("ldonotprnt").Value = dr("Ldonotprnt")
+          cmdQuestionUpdate.Parameters("lsurvey").Value = dr("Lsurvey")
+          cmdQuestionUpdate.Parameters("nminage").Value = dr("Nminage")
+          cmdQuestionUpdate.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+          cmdQuestionUpdate.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+      Else
+        Try
+          cmdQuestionInsert.Parameters("number").Value = dr("Number")
+          cmdQuestionInsert.Parameters("title").Value = "" & dr("Title")
+          cmdQuestionInsert.Parameters("question").Value = "" & dr("Question")
+          cmdQuestionInsert.Parameters("freetext").Value = dr("Freetext")
+          cmdQuestionInsert.Parameters("type").Value = dr("Type")
+          cmdQuestionInsert.Parameters("min").Value = dr("Min")
+          cmdQuestionInsert.Parameters("max").Value = dr("Max")
+          cmdQuestionInsert.Parameters("unique").Value = dr("Unique")
+          cmdQuestionInsert.Parameters("ldonotprnt").Value = dr("Ldonotprnt")
+          cmdQuestionInsert.Parameters("lsurvey").Value = dr("Lsurvey")
+          cmdQuestionInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+          cmdQuestionInsert.Parameters("nminage").Value = dr("Nminage")
+          cmdQuestionInsert.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+      End If
+      Exit Do
+    Loop
+    Return True
+  End Function
+
+  ''' <summary>
+  ''' Replaces every question choice with the rows given: one purge of QUESTIONCHOICES, then one
+  ''' insert per row, each tried up to 20 times. Returns False after logging the first failure.
+  ''' </summary>
+  Public Function Process_QuestionChoice_Records(ByVal dt As DataTable) As Boolean
+    Dim rownum As Integer = 1
+    Dim retries As Integer
+
+    Try
+      cmdQuestionChoicePurge.ExecuteScalar()
+    Catch ex As Exception
+      Application.DoEvents()
+      Log.Write_Log("Failed to purge question choice records error=" & ex.Message)
+      Return False
+    End Try
+
+    For Each dr As DataRow In dt.Rows
+      retries = 20
+      Do
+        Try
+          cmdQuestionChoiceInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+          cmdQuestionChoiceInsert.Parameters("CQUESTID").Value = UCase(dr("Cquestid"))
+          cmdQuestionChoiceInsert.Parameters("CCHOICE").Value = "" & dr("Cchoice")
+          cmdQuestionChoiceInsert.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to insert question choice row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+        Exit Do
+      Loop
+      rownum += 1
+    Next
+
+    Return True
+  End Function
+
 #End Region
 
 #Region "Unit database"
@@ -258,13 +446,77 @@ Module Touch
     cmdUnitPurge = New OleDbCommand("DELETE FROM `unitofsale`", m_conn)
   End Sub
 
-#End Region
+  ''' <summary>
+  ''' Runs once with no retry. A failure is logged and returns False.
+  ''' </summary>
+  Public Function Purge_Unit_Records() As Boolean
+    Try
+      cmdUnitPurge.ExecuteScalar()
+    Catch ex As Exception
+      Application.DoEvents()
+      Log.Write_Log("Failed to purge unit of sale records error=" & ex.Message)
+      Return False
+    End Try
+    Return True
+  End Function
 
   ''' <summary>
-  ''' This single connection is shared by every command in the module. It must be set before any
-  ''' Init sub runs, because each command stores the connection reference it was given when it was
-  ''' created.
+  ''' Writes one unit of sale (Touch_Unit with Prog_Unit.Quantity), matched on its upper-cased
+  ''' unique id: update when found, else insert. Each write is tried up to 20 times.
   ''' </summary>
-  Public m_conn As OleDbConnection
+  Public Function Process_Unit_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+    Dim cnt As Integer
+    Dim retries As Integer = 20
+
+    cmdUnitFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+    Try
+      cnt = cmdUnitFind.ExecuteScalar()
+    Catch ex As Exception
+      Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+      Return False
+    End Try
+
+    Do
+      If cnt > 0 Then
+        Try
+          cmdUnitUpdate.Parameters("desc").Value = "" & dr("Desc")
+          cmdUnitUpdate.Parameters("prefix").Value = "" & dr("Prefix")
+          cmdUnitUpdate.Parameters("qty").Value = dr("Quantity")
+          cmdUnitUpdate.Parameters("rate").Value = dr("Rate")
+          cmdUnitUpdate.Parameters("dtlastedit").Value = Date.Now
+          cmdUnitUpdate.Parameters("ldfltsell").Value = dr("Ldfltsell")
+          cmdUnitUpdate.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+          cmdUnitUpdate.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+      Else
+        Try
+          cmdUnitInsert.Parameters("prefix").Value = "" & dr("Prefix")
+          cmdUnitInsert.Parameters("qty").Value = dr("Quantity")
+          cmdUnitInsert.Parameters("rate").Value = dr("Rate")
+          cmdUnitInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+          cmdUnitInsert.Parameters("dtlastedit").Value = Date.Now
+          cmdUnitInsert.Parameters("ldfltsell").Value = dr("Ldfltsell")
+          cmdUnitInsert.Parameters("desc").Value = "" & dr("Desc")
+          cmdUnitInsert.ExecuteScalar()
+        Catch ex As Exception
+          Application.DoEvents()
+          retries -= 1
+          If retries > 0 Then Continue Do
+          Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+          Return False
+        End Try
+      End If
+      Exit Do
+    Loop
+    Return True
+  End Function
+
+#End Region
 
 End Module

@@ -124,6 +124,120 @@ Partial Module Touch
 
     End Sub
 
+    ''' <summary>
+    ''' Writes one Touch_Shift row: update by unique id, else update by shift number (which also
+    ''' gives the row the imported unique id), else insert. One budget of 20 write attempts is shared
+    ''' by the three branches. Returns False after logging a failed find or write.
+    ''' </summary>
+    Public Function Process_Shift_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+        Dim found As Integer
+        Dim retries As Integer = 20
+
+        cmdShiftFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+        Try
+            found = cmdShiftFind.ExecuteScalar()
+        Catch ex As Exception
+            Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+            Return False
+        End Try
+
+        Do
+            If found > 0 Then
+                Try
+                    cmdShiftUpdate.Parameters("number").Value = dr("Number")
+                    cmdShiftUpdate.Parameters("title").Value = "" & dr("Title")
+                    cmdShiftUpdate.Parameters("plevel").Value = dr("Plevel")
+                    cmdShiftUpdate.Parameters("startdate").Value = dr("Startdate")
+                    cmdShiftUpdate.Parameters("enddate").Value = dr("Enddate")
+                    cmdShiftUpdate.Parameters("starttime").Value = "" & dr("Starttime")
+                    cmdShiftUpdate.Parameters("endtime").Value = "" & dr("Endtime")
+                    cmdShiftUpdate.Parameters("sunday").Value = dr("Sunday")
+                    cmdShiftUpdate.Parameters("monday").Value = dr("Monday")
+                    cmdShiftUpdate.Parameters("tuesday").Value = dr("Tuesday")
+                    cmdShiftUpdate.Parameters("wednesday").Value = dr("Wednesday")
+                    cmdShiftUpdate.Parameters("thursday").Value = dr("Thursday")
+                    cmdShiftUpdate.Parameters("friday").Value = dr("Friday")
+                    cmdShiftUpdate.Parameters("saturday").Value = dr("Saturday")
+                    cmdShiftUpdate.Parameters("lonstop").Value = dr("Lonstop")
+                    cmdShiftUpdate.Parameters("mplu").Value = "" & dr("Mplu")
+                    cmdShiftUpdate.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdShiftUpdate.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            End If
+            cmdShiftFindID.Parameters("number").Value = dr("Number")
+            Try
+                found = cmdShiftFindID.ExecuteScalar()
+            Catch ex As Exception
+                Log.Write_Log("Failed to execute find ID command for row " & rownum.ToString & " error=" & ex.Message)
+                Return False
+            End Try
+            If found > 0 Then
+                Try
+                    cmdShiftUpdateID.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                    cmdShiftUpdateID.Parameters("title").Value = "" & dr("Title")
+                    cmdShiftUpdateID.Parameters("plevel").Value = dr("Plevel")
+                    cmdShiftUpdateID.Parameters("startdate").Value = dr("Startdate")
+                    cmdShiftUpdateID.Parameters("enddate").Value = dr("Enddate")
+                    cmdShiftUpdateID.Parameters("starttime").Value = "" & dr("Starttime")
+                    cmdShiftUpdateID.Parameters("endtime").Value = "" & dr("Endtime")
+                    cmdShiftUpdateID.Parameters("sunday").Value = dr("Sunday")
+                    cmdShiftUpdateID.Parameters("monday").Value = dr("Monday")
+                    cmdShiftUpdateID.Parameters("tuesday").Value = dr("Tuesday")
+                    cmdShiftUpdateID.Parameters("wednesday").Value = dr("Wednesday")
+                    cmdShiftUpdateID.Parameters("thursday").Value = dr("Thursday")
+                    cmdShiftUpdateID.Parameters("friday").Value = dr("Friday")
+                    cmdShiftUpdateID.Parameters("saturday").Value = dr("Saturday")
+                    cmdShiftUpdateID.Parameters("lonstop").Value = dr("Lonstop")
+                    cmdShiftUpdateID.Parameters("mplu").Value = "" & dr("Mplu")
+                    cmdShiftUpdateID.Parameters("number").Value = dr("Number")
+                    cmdShiftUpdateID.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+                Exit Do
+            End If
+            Try
+                cmdShiftInsert.Parameters("number").Value = dr("Number")
+                cmdShiftInsert.Parameters("title").Value = "" & dr("Title")
+                cmdShiftInsert.Parameters("plevel").Value = dr("Plevel")
+                cmdShiftInsert.Parameters("startdate").Value = dr("Startdate")
+                cmdShiftInsert.Parameters("enddate").Value = dr("Enddate")
+                cmdShiftInsert.Parameters("starttime").Value = "" & dr("Starttime")
+                cmdShiftInsert.Parameters("endtime").Value = "" & dr("Endtime")
+                cmdShiftInsert.Parameters("sunday").Value = dr("Sunday")
+                cmdShiftInsert.Parameters("monday").Value = dr("Monday")
+                cmdShiftInsert.Parameters("tuesday").Value = dr("Tuesday")
+                cmdShiftInsert.Parameters("wednesday").Value = dr("Wednesday")
+                cmdShiftInsert.Parameters("thursday").Value = dr("Thursday")
+                cmdShiftInsert.Parameters("friday").Value = dr("Friday")
+                cmdShiftInsert.Parameters("saturday").Value = dr("Saturday")
+                cmdShiftInsert.Parameters("lonstop").Value = dr("Lonstop")
+                cmdShiftInsert.Parameters("mplu").Value = "" & dr("Mplu")
+                cmdShiftInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+                cmdShiftInsert.ExecuteScalar()
+            Catch ex As Exception
+                Application.DoEvents()
+                retries -= 1
+                If retries > 0 Then Continue Do
+                Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+                Return False
+            End Try
+            Exit Do
+        Loop
+        Return True
+    End Function
+
 #End Region
 
 End Module

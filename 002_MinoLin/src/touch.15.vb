@@ -96,6 +96,103 @@ Partial Module Touch
         cmdCustomerAddressFind.Parameters.Add("cuniqueid", OleDbType.Char, 0)
         cmdCustomerAddressFind.Parameters.Add("ccustid", OleDbType.Char, 0)
     End Sub
+
+    ''' <summary>
+    ''' Writes one Touch_Customer_Address row, matched on its unique id together with the owning
+    ''' customer's unique id (CUSTOMERCUNIQUEID, as for customer cards): update when found, else
+    ''' insert. Each write is tried up to 20 times. Returns False after logging a failed find or write.
+    ''' </summary>
+    Public Function Process_CustomerAddress_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
+        Dim cnt As Integer
+        Dim retries As Integer = 20
+
+        cmdCustomerAddressFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
+        cmdCustomerAddressFind.Parameters("ccustid").Value = UCase(dr("CUSTOMERCUNIQUEID"))
+        Try
+            cnt = cmdCustomerAddressFind.ExecuteScalar()
+        Catch ex As Exception
+            Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
+            Return False
+        End Try
+
+        Do
+            If cnt > 0 Then
+                Try
+                    cmdCustomerAddressUpdate.Parameters("CADDRESS1").Value = "" & dr("CADDRESS1")
+                    cmdCustomerAddressUpdate.Parameters("CADDRESS2").Value = "" & dr("CADDRESS2")
+                    cmdCustomerAddressUpdate.Parameters("CADDRESS3").Value = "" & dr("CADDRESS3")
+                    cmdCustomerAddressUpdate.Parameters("CTOWN").Value = "" & dr("CTOWN")
+                    cmdCustomerAddressUpdate.Parameters("CCOUNTY").Value = "" & dr("CCOUNTY")
+                    cmdCustomerAddressUpdate.Parameters("CCOUNTRY").Value = "" & dr("CCOUNTRY")
+                    cmdCustomerAddressUpdate.Parameters("CPOSTCODE").Value = "" & dr("CPOSTCODE")
+                    cmdCustomerAddressUpdate.Parameters("dtlastedit").Value = DateTime.Now
+                    cmdCustomerAddressUpdate.Parameters("CMOBILE").Value = "" & dr("CMOBILE")
+                    cmdCustomerAddressUpdate.Parameters("CTEL").Value = "" & dr("CTEL")
+                    cmdCustomerAddressUpdate.Parameters("CTEL2").Value = "" & dr("CTEL2")
+                    cmdCustomerAddressUpdate.Parameters("CFAX").Value = "" & dr("CFAX")
+                    cmdCustomerAddressUpdate.Parameters("TEL").Value = "" & dr("TEL")
+                    cmdCustomerAddressUpdate.Parameters("TEL2").Value = "" & dr("TEL2")
+                    cmdCustomerAddressUpdate.Parameters("FAX").Value = "" & dr("FAX")
+                    cmdCustomerAddressUpdate.Parameters("EMAIL").Value = "" & dr("EMAIL")
+                    cmdCustomerAddressUpdate.Parameters("CPHONEAREA").Value = "" & dr("CPHONEAREA")
+                    cmdCustomerAddressUpdate.Parameters("CMOBAREA").Value = "" & dr("CMOBAREA")
+                    cmdCustomerAddressUpdate.Parameters("CPHONEARE2").Value = "" & dr("CPHONEARE2")
+                    cmdCustomerAddressUpdate.Parameters("CFAXAREA").Value = "" & dr("CFAXAREA")
+                    cmdCustomerAddressUpdate.Parameters("CPHONECTY").Value = "" & dr("CPHONECTY")
+                    cmdCustomerAddressUpdate.Parameters("CPHONECTY2").Value = "" & dr("CPHONECTY2")
+                    cmdCustomerAddressUpdate.Parameters("CMOBCTY").Value = "" & dr("CMOBCTY")
+                    cmdCustomerAddressUpdate.Parameters("CFAXCTY").Value = "" & dr("CFAXCTY")
+                    cmdCustomerAddressUpdate.Parameters("CUNIQUEID").Value = UCase(dr("Cuniqueid"))
+                    cmdCustomerAddressUpdate.Parameters("CCUSTID").Value = UCase(dr("CUSTOMERCUNIQUEID"))
+                    cmdCustomerAddressUpdate.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+            Else
+                Try
+                    cmdCustomerAddressInsert.Parameters("CUNIQUEID").Value = UCase(dr("Cuniqueid"))
+                    cmdCustomerAddressInsert.Parameters("CCUSTID").Value = UCase(dr("CUSTOMERCUNIQUEID"))
+                    cmdCustomerAddressInsert.Parameters("CADDRESS1").Value = "" & dr("CADDRESS1")
+                    cmdCustomerAddressInsert.Parameters("CADDRESS2").Value = "" & dr("CADDRESS2")
+                    cmdCustomerAddressInsert.Parameters("CADDRESS3").Value = "" & dr("CADDRESS3")
+                    cmdCustomerAddressInsert.Parameters("CTOWN").Value = "" & dr("CTOWN")
+                    cmdCustomerAddressInsert.Parameters("CCOUNTY").Value = "" & dr("CCOUNTY")
+                    cmdCustomerAddressInsert.Parameters("CCOUNTRY").Value = "" & dr("CCOUNTRY")
+                    cmdCustomerAddressInsert.Parameters("CPOSTCODE").Value = "" & dr("CPOSTCODE")
+                    cmdCustomerAddressInsert.Parameters("dtlastedit").Value = DateTime.Now
+                    cmdCustomerAddressInsert.Parameters("CMOBILE").Value = "" & dr("CMOBILE")
+                    cmdCustomerAddressInsert.Parameters("CTEL").Value = "" & dr("CTEL")
+                    cmdCustomerAddressInsert.Parameters("CTEL2").Value = "" & dr("CTEL2")
+                    cmdCustomerAddressInsert.Parameters("CFAX").Value = "" & dr("CFAX")
+                    cmdCustomerAddressInsert.Parameters("TEL").Value = "" & dr("TEL")
+                    cmdCustomerAddressInsert.Parameters("TEL2").Value = "" & dr("TEL2")
+                    cmdCustomerAddressInsert.Parameters("FAX").Value = "" & dr("FAX")
+                    cmdCustomerAddressInsert.Parameters("EMAIL").Value = "" & dr("EMAIL")
+                    cmdCustomerAddressInsert.Parameters("CPHONEAREA").Value = "" & dr("CPHONEAREA")
+                    cmdCustomerAddressInsert.Parameters("CMOBAREA").Value = "" & dr("CMOBAREA")
+                    cmdCustomerAddressInsert.Parameters("CPHONEARE2").Value = "" & dr("CPHONEARE2")
+                    cmdCustomerAddressInsert.Parameters("CFAXAREA").Value = "" & dr("CFAXAREA")
+                    cmdCustomerAddressInsert.Parameters("CPHONECTY").Value = "" & dr("CPHONECTY")
+                    cmdCustomerAddressInsert.Parameters("CPHONECTY2").Value = "" & dr("CPHONECTY2")
+                    cmdCustomerAddressInsert.Parameters("CMOBCTY").Value = "" & dr("CMOBCTY")
+                    cmdCustomerAddressInsert.Parameters("CFAXCTY").Value = "" & dr("CFAXCTY")
+                    cmdCustomerAddressInsert.ExecuteScalar()
+                Catch ex As Exception
+                    Application.DoEvents()
+                    retries -= 1
+                    If retries > 0 Then Continue Do
+                    Log.Write_Log("Failed to insert row " & rownum.ToString & " error=" & ex.Message)
+                    Return False
+                End Try
+            End If
+            Exit Do
+        Loop
+        Return True
+    End Function
     ''' <summary>
     ''' Builds the customerPopulatedData commands. As with the address commands, parameter order
     ''' must follow placeholder order.
