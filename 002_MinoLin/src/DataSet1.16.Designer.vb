@@ -1,8 +1,461 @@
 Partial Public Class DataSet1
     Inherits Global.System.Data.DataSet
     
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
     Partial Public Class mixandmatchoffersDataTable
         Inherits Global.System.Data.TypedTableBase(Of mixandmatchoffersRow)
+        
+        Private columncuniqueid As Global.System.Data.DataColumn
+        
+        Private columnntype As Global.System.Data.DataColumn
+        
+        Private columncdesc As Global.System.Data.DataColumn
+        
+        Private columnnfixedam As Global.System.Data.DataColumn
+        
+        Private columnnamoff As Global.System.Data.DataColumn
+        
+        Private columnnamdisc As Global.System.Data.DataColumn
+        
+        Private columnlfree As Global.System.Data.DataColumn
+        
+        Private columnnunique As Global.System.Data.DataColumn
+        
+        Private columndstartdate As Global.System.Data.DataColumn
+        
+        Private columndenddate As Global.System.Data.DataColumn
+        
+        Private columncstarttime As Global.System.Data.DataColumn
+        
+        Private columncendtime As Global.System.Data.DataColumn
+        
+        Private columnlonstop As Global.System.Data.DataColumn
+        
+        Private columnmgroup1 As Global.System.Data.DataColumn
+        
+        Private columnmgroup2 As Global.System.Data.DataColumn
+        
+        Private columnmgroup3 As Global.System.Data.DataColumn
+        
+        Private columnmgroup4 As Global.System.Data.DataColumn
+        
+        Private columnmgroup5 As Global.System.Data.DataColumn
+        
+        Private columnnqty1 As Global.System.Data.DataColumn
+        
+        Private columnnqty2 As Global.System.Data.DataColumn
+        
+        Private columnnqty3 As Global.System.Data.DataColumn
+        
+        Private columnnqty4 As Global.System.Data.DataColumn
+        
+        Private columnnqty5 As Global.System.Data.DataColumn
+        
+        Private columnlunique1 As Global.System.Data.DataColumn
+        
+        Private columnlunique2 As Global.System.Data.DataColumn
+        
+        Private columnlunique3 As Global.System.Data.DataColumn
+        
+        Private columnlunique4 As Global.System.Data.DataColumn
+        
+        Private columnlunique5 As Global.System.Data.DataColumn
+        
+        Private columnlmonday As Global.System.Data.DataColumn
+        
+        Private columnltuesday As Global.System.Data.DataColumn
+        
+        Private columnlwednesday As Global.System.Data.DataColumn
+        
+        Private columnlthursday As Global.System.Data.DataColumn
+        
+        Private columnlfriday As Global.System.Data.DataColumn
+        
+        Private columnlsaturday As Global.System.Data.DataColumn
+        
+        Private columnlsunday As Global.System.Data.DataColumn
+        
+        Private columnnpriority As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "mixandmatchoffers"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property cuniqueidColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncuniqueid
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ntypeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnntype
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property cdescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncdesc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nfixedamColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnfixedam
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property namoffColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnamoff
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property namdiscColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnamdisc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lfreeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlfree
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nuniqueColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnunique
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property dstartdateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columndstartdate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property denddateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columndenddate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property cstarttimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncstarttime
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property cendtimeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncendtime
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lonstopColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlonstop
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property mgroup1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmgroup1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property mgroup2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmgroup2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property mgroup3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmgroup3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property mgroup4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmgroup4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property mgroup5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnmgroup5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nqty1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnqty1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nqty2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnqty2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nqty3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnqty3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nqty4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnqty4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nqty5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnqty5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lunique1Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlunique1
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lunique2Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlunique2
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lunique3Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlunique3
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lunique4Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlunique4
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lunique5Column() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlunique5
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lmondayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlmonday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property ltuesdayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnltuesday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lwednesdayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlwednesday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lthursdayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlthursday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lfridayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlfriday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lsaturdayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlsaturday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property lsundayColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnlsunday
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property npriorityColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnpriority
+            End Get
+        End Property
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event mixandmatchoffersRowChanging As mixandmatchoffersRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event mixandmatchoffersRowChanged As mixandmatchoffersRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event mixandmatchoffersRowDeleting As mixandmatchoffersRowChangeEventHandler
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event mixandmatchoffersRowDeleted As mixandmatchoffersRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columncuniqueid = MyBase.Columns("cuniqueid")
+            Me.columnntype = MyBase.Columns("ntype")
+            Me.columncdesc = MyBase.Columns("cdesc")
+            Me.columnnfixedam = MyBase.Columns("nfixedam")
+            Me.columnnamoff = MyBase.Columns("namoff")
+            Me.columnnamdisc = MyBase.Columns("namdisc")
+            Me.columnlfree = MyBase.Columns("lfree")
+            Me.columnnunique = MyBase.Columns("nunique")
+            Me.columndstartdate = MyBase.Columns("dstartdate")
+            Me.columndenddate = MyBase.Columns("denddate")
+            Me.columncstarttime = MyBase.Columns("cstarttime")
+            Me.columncendtime = MyBase.Columns("cendtime")
+            Me.columnlonstop = MyBase.Columns("lonstop")
+            Me.columnmgroup1 = MyBase.Columns("mgroup1")
+            Me.columnmgroup2 = MyBase.Columns("mgroup2")
+            Me.columnmgroup3 = MyBase.Columns("mgroup3")
+            Me.columnmgroup4 = MyBase.Columns("mgroup4")
+            Me.columnmgroup5 = MyBase.Columns("mgroup5")
+            Me.columnnqty1 = MyBase.Columns("nqty1")
+            Me.columnnqty2 = MyBase.Columns("nqty2")
+            Me.columnnqty3 = MyBase.Columns("nqty3")
+            Me.columnnqty4 = MyBase.Columns("nqty4")
+            Me.columnnqty5 = MyBase.Columns("nqty5")
+            Me.columnlunique1 = MyBase.Columns("lunique1")
+            Me.columnlunique2 = MyBase.Columns("lunique2")
+            Me.columnlunique3 = MyBase.Columns("lunique3")
+            Me.columnlunique4 = MyBase.Columns("lunique4")
+            Me.columnlunique5 = MyBase.Columns("lunique5")
+            Me.columnlmonday = MyBase.Columns("lmonday")
+            Me.columnltuesday = MyBase.Columns("ltuesday")
+            Me.columnlwednesday = MyBase.Columns("lwednesday")
+            Me.columnlthursday = MyBase.Columns("lthursday")
+            Me.columnlfriday = MyBase.Columns("lfriday")
+            Me.columnlsaturday = MyBase.Columns("lsaturday")
+            Me.columnlsunday = MyBase.Columns("lsunday")
+            Me.columnnpriority = MyBase.Columns("npriority")
+        End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _

@@ -51,7 +51,7 @@ Partial Public Class DataSet1
     
     Private tableTillLinks As TillLinksDataTable
     
-    Private tableInnoTills As InnoTillsDataTable
+    Private tableBeltarixTills As BeltarixTillsDataTable
     
     Private tableLog_Files As Log_FilesDataTable
     
@@ -141,8 +141,8 @@ Partial Public Class DataSet1
             If (Not (ds.Tables("TillLinks")) Is Nothing) Then
                 MyBase.Tables.Add(New TillLinksDataTable(ds.Tables("TillLinks")))
             End If
-            If (Not (ds.Tables("InnoTills")) Is Nothing) Then
-                MyBase.Tables.Add(New InnoTillsDataTable(ds.Tables("InnoTills")))
+            If (Not (ds.Tables("BeltarixTills")) Is Nothing) Then
+                MyBase.Tables.Add(New BeltarixTillsDataTable(ds.Tables("BeltarixTills")))
             End If
             If (Not (ds.Tables("Log_Files")) Is Nothing) Then
                 MyBase.Tables.Add(New Log_FilesDataTable(ds.Tables("Log_Files")))
@@ -358,9 +358,9 @@ Partial Public Class DataSet1
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
      Global.System.ComponentModel.Browsable(false),  _
      Global.System.ComponentModel.DesignerSerializationVisibility(Global.System.ComponentModel.DesignerSerializationVisibility.Content)>  _
-    Public ReadOnly Property InnoTills() As InnoTillsDataTable
+    Public ReadOnly Property BeltarixTills() As BeltarixTillsDataTable
         Get
-            Return Me.tableInnoTills
+            Return Me.tableBeltarixTills
         End Get
     End Property
     
@@ -498,8 +498,8 @@ Partial Public Class DataSet1
             If (Not (ds.Tables("TillLinks")) Is Nothing) Then
                 MyBase.Tables.Add(New TillLinksDataTable(ds.Tables("TillLinks")))
             End If
-            If (Not (ds.Tables("InnoTills")) Is Nothing) Then
-                MyBase.Tables.Add(New InnoTillsDataTable(ds.Tables("InnoTills")))
+            If (Not (ds.Tables("BeltarixTills")) Is Nothing) Then
+                MyBase.Tables.Add(New BeltarixTillsDataTable(ds.Tables("BeltarixTills")))
             End If
             If (Not (ds.Tables("Log_Files")) Is Nothing) Then
                 MyBase.Tables.Add(New Log_FilesDataTable(ds.Tables("Log_Files")))
@@ -650,10 +650,10 @@ Partial Public Class DataSet1
                 Me.tableTillLinks.InitVars
             End If
         End If
-        Me.tableInnoTills = CType(MyBase.Tables("InnoTills"),InnoTillsDataTable)
+        Me.tableBeltarixTills = CType(MyBase.Tables("BeltarixTills"),BeltarixTillsDataTable)
         If (initTable = true) Then
-            If (Not (Me.tableInnoTills) Is Nothing) Then
-                Me.tableInnoTills.InitVars
+            If (Not (Me.tableBeltarixTills) Is Nothing) Then
+                Me.tableBeltarixTills.InitVars
             End If
         End If
         Me.tableLog_Files = CType(MyBase.Tables("Log_Files"),Log_FilesDataTable)
@@ -663,5 +663,307 @@ Partial Public Class DataSet1
             End If
         End If
     End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub InitClass()
+        Me.DataSetName = "DataSet1"
+        Me.Prefix = ""
+        Me.Namespace = "http://tempuri.org/DataSet1.xsd"
+        Me.EnforceConstraints = true
+        Me.SchemaSerializationMode = Global.System.Data.SchemaSerializationMode.IncludeSchema
+        Me.tablevatcodes = New vatcodesDataTable()
+        MyBase.Tables.Add(Me.tablevatcodes)
+        Me.tablesupplier = New supplierDataTable()
+        MyBase.Tables.Add(Me.tablesupplier)
+        Me.tabledepart = New departDataTable()
+        MyBase.Tables.Add(Me.tabledepart)
+        Me.tablegroups = New groupsDataTable()
+        MyBase.Tables.Add(Me.tablegroups)
+        Me.tablestock = New stockDataTable()
+        MyBase.Tables.Add(Me.tablestock)
+        Me.tablepriceshift = New priceshiftDataTable()
+        MyBase.Tables.Add(Me.tablepriceshift)
+        Me.tableunitofsale = New unitofsaleDataTable()
+        MyBase.Tables.Add(Me.tableunitofsale)
+        Me.tablequestions = New questionsDataTable()
+        MyBase.Tables.Add(Me.tablequestions)
+        Me.tablebutton = New buttonDataTable()
+        MyBase.Tables.Add(Me.tablebutton)
+        Me.tablechargesheetbuttons = New chargesheetbuttonsDataTable()
+        MyBase.Tables.Add(Me.tablechargesheetbuttons)
+        Me.tabledepartmentbuttons = New departmentbuttonsDataTable()
+        MyBase.Tables.Add(Me.tabledepartmentbuttons)
+        Me.tablescreen_titles = New screen_titlesDataTable()
+        MyBase.Tables.Add(Me.tablescreen_titles)
+        Me.tablestock1 = New stock1DataTable()
+        MyBase.Tables.Add(Me.tablestock1)
+        Me.tableopen_price = New open_priceDataTable()
+        MyBase.Tables.Add(Me.tableopen_price)
+        Me.tableoperator = New operatorDataTable()
+        MyBase.Tables.Add(Me.tableoperator)
+        Me.tablemixandmatchoffers = New mixandmatchoffersDataTable()
+        MyBase.Tables.Add(Me.tablemixandmatchoffers)
+        Me.tablestock2 = New stock2DataTable()
+        MyBase.Tables.Add(Me.tablestock2)
+        Me.tableTouch_SellAlt = New Touch_SellAltDataTable()
+        MyBase.Tables.Add(Me.tableTouch_SellAlt)
+        Me.tableTillLinks = New TillLinksDataTable()
+        MyBase.Tables.Add(Me.tableTillLinks)
+        Me.tableBeltarixTills = New BeltarixTillsDataTable()
+        MyBase.Tables.Add(Me.tableBeltarixTills)
+        Me.tableLog_Files = New Log_FilesDataTable()
+        MyBase.Tables.Add(Me.tableLog_Files)
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Private Sub SchemaChanged(ByVal sender As Object, ByVal e As Global.System.ComponentModel.CollectionChangeEventArgs)
+        If (e.Action = Global.System.ComponentModel.CollectionChangeAction.Remove) Then
+            Me.InitVars
+        End If
+    End Sub
+    
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Shared Function GetTypedDataSetSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+        Dim ds As DataSet1 = New DataSet1()
+        Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+        Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+        Dim any As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+        any.Namespace = ds.Namespace
+        sequence.Items.Add(any)
+        type.Particle = sequence
+        Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+        If xs.Contains(dsSchema.TargetNamespace) Then
+            Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+            Try 
+                Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                dsSchema.Write(s1)
+                Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                Do While schemas.MoveNext
+                    schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                    s2.SetLength(0)
+                    schema.Write(s2)
+                    If (s1.Length = s2.Length) Then
+                        s1.Position = 0
+                        s2.Position = 0
+                        
+                        Do While ((s1.Position <> s1.Length)  _
+                                    AndAlso (s1.ReadByte = s2.ReadByte))
+                            
+                            
+                        Loop
+                        If (s1.Position = s1.Length) Then
+                            Return type
+                        End If
+                    End If
+                    
+                Loop
+            Finally
+                If (Not (s1) Is Nothing) Then
+                    s1.Close
+                End If
+                If (Not (s2) Is Nothing) Then
+                    s2.Close
+                End If
+            End Try
+        End If
+        xs.Add(dsSchema)
+        Return type
+    End Function
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub supplierRowChangeEventHandler(ByVal sender As Object, ByVal e As supplierRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub departRowChangeEventHandler(ByVal sender As Object, ByVal e As departRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub groupsRowChangeEventHandler(ByVal sender As Object, ByVal e As groupsRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub stockRowChangeEventHandler(ByVal sender As Object, ByVal e As stockRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub priceshiftRowChangeEventHandler(ByVal sender As Object, ByVal e As priceshiftRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub unitofsaleRowChangeEventHandler(ByVal sender As Object, ByVal e As unitofsaleRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub questionsRowChangeEventHandler(ByVal sender As Object, ByVal e As questionsRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub buttonRowChangeEventHandler(ByVal sender As Object, ByVal e As buttonRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub chargesheetbuttonsRowChangeEventHandler(ByVal sender As Object, ByVal e As chargesheetbuttonsRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub departmentbuttonsRowChangeEventHandler(ByVal sender As Object, ByVal e As departmentbuttonsRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub screen_titlesRowChangeEventHandler(ByVal sender As Object, ByVal e As screen_titlesRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub stock1RowChangeEventHandler(ByVal sender As Object, ByVal e As stock1RowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub open_priceRowChangeEventHandler(ByVal sender As Object, ByVal e As open_priceRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub operatorRowChangeEventHandler(ByVal sender As Object, ByVal e As operatorRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub mixandmatchoffersRowChangeEventHandler(ByVal sender As Object, ByVal e As mixandmatchoffersRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub stock2RowChangeEventHandler(ByVal sender As Object, ByVal e As stock2RowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub Touch_SellAltRowChangeEventHandler(ByVal sender As Object, ByVal e As Touch_SellAltRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub TillLinksRowChangeEventHandler(ByVal sender As Object, ByVal e As TillLinksRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub BeltarixTillsRowChangeEventHandler(ByVal sender As Object, ByVal e As BeltarixTillsRowChangeEvent)
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+    Public Delegate Sub Log_FilesRowChangeEventHandler(ByVal sender As Object, ByVal e As Log_FilesRowChangeEvent)
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class vatcodesDataTable
+        Inherits Global.System.Data.TypedTableBase(Of vatcodesRow)
+        
+        Private columnnumber As Global.System.Data.DataColumn
+        
+        Private columndesc As Global.System.Data.DataColumn
+        
+        Private columnrate As Global.System.Data.DataColumn
+        
+        Private columncaltdesc As Global.System.Data.DataColumn
+        
+        Private columnnminvalue As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "vatcodes"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property numberColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnumber
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property descColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columndesc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property rateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnrate
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property caltdescColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncaltdesc
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public ReadOnly Property nminvalueColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnnminvalue
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnnumber = MyBase.Columns("number")
+            Me.columndesc = MyBase.Columns("desc")
+            Me.columnrate = MyBase.Columns("rate")
+            Me.columncaltdesc = MyBase.Columns("caltdesc")
+            Me.columnnminvalue = MyBase.Columns("nminvalue")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnnumber = New Global.System.Data.DataColumn("number", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnnumber)
+            Me.columndesc = New Global.System.Data.DataColumn("desc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columndesc)
+            Me.columnrate = New Global.System.Data.DataColumn("rate", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnrate)
+            Me.columncaltdesc = New Global.System.Data.DataColumn("caltdesc", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncaltdesc)
+            Me.columnnminvalue = New Global.System.Data.DataColumn("nminvalue", GetType(Decimal), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnnminvalue)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New vatcodesRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(vatcodesRow)
+        End Function
+        
+    End Class
     
 End Class
