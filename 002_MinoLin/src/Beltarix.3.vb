@@ -7,7 +7,6 @@ Imports System.Runtime.InteropServices
 Imports Newtonsoft.Json
 
 Partial Module Beltarix
-    Private m_ConnectionString As String
 
 #Region "Touchstone Peripheral Database"
     ''' <summary>

@@ -12,9 +12,10 @@ Partial Module Beltarix
 
     ''' <summary>
     ''' Set only when an insert fails on a NULL CUNIQUEID; other failures leave the previous message
-    ''' in place.
+    ''' in place. It starts empty, because Post_To_Failed sends it as a parameter and SqlClient
+    ''' refuses a parameter whose value is Nothing.
     ''' </summary>
-    Dim strFailedMessage As String
+    Dim strFailedMessage As String = ""
 #End Region
 
 #Region "Process details"

@@ -13,12 +13,6 @@ Partial Module Beltarix
     Public bHasFailed As Boolean
 
     ''' <summary>
-    ''' Process_Deletes needs this to hold a "CES_DELETE" table before it runs. Without that table,
-    ''' Tables("CES_DELETE") is Nothing and the first line of the sub throws.
-    ''' </summary>
-    Private m_ds As DataSet
-
-    ''' <summary>
     ''' Stores one sales line that could not be posted in the failure table. Returns 0 on success
     ''' and -1 if the connection cannot be opened or the insert fails. cmdFailedPlu must already
     ''' hold every parameter named below, or the name lookup throws.

@@ -3,7 +3,6 @@ Imports System.Xml
 
 Partial Module Beltarix
 
-    Private cmdCustomerCardInsert As SqlClient.SqlCommand
     Private daFailedRecords As SqlClient.SqlDataAdapter
     Private cmdFailedDelete As SqlClient.SqlCommand
     Private cmdCheckBarcode As SqlClient.SqlCommand

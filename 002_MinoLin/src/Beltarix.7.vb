@@ -7,15 +7,6 @@ Imports System.Data.SqlClient
 Partial Module Beltarix
 
 
-    ' *** insert commands ***
-    Private cmdCustomerInsert As SqlCommand
-    ''' <summary>
-    ''' Both insert commands must be built with every parameter named below before Add_Customer or
-    ''' Add_Customer_Address is called; a Nothing command throws on first use.
-    ''' </summary>
-    Private cmdCustomerAddressInsert As SqlCommand
-
-
     ''' <summary>
     ''' Copies one address row into the shared insert command and runs it. Every parameter is
     ''' overwritten on each call, so no value carries over from the previous row.
@@ -28,7 +19,7 @@ Partial Module Beltarix
         cmdCustomerAddressInsert.Parameters("@CUNIQUEID").Value() = dr("CUNIQUEID")
         cmdCustomerAddressInsert.Parameters("@CADDRESS1").Value() = dr("CADDRESS1")
         cmdCustomerAddressInsert.Parameters("@CADDRESS2").Value() = dr("CADDRESS2")
-        cmdCustomerAddressInsert.Parameters("@CADDRESS3").Value() = dr("CADDRESS2")
+        cmdCustomerAddressInsert.Parameters("@CADDRESS3").Value() = dr("CADDRESS3")
         cmdCustomerAddressInsert.Parameters("@CTOWN").Value() = dr("CTOWN")
         cmdCustomerAddressInsert.Parameters("@CCOUNTY").Value() = dr("CCOUNTY")
         cmdCustomerAddressInsert.Parameters("@CCOUNTRY").Value() = dr("CCOUNTRY")

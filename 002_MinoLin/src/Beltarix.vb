@@ -1,7 +1,5 @@
 Partial Module Beltarix
 
-    Private m_Conn As SqlClient.SqlConnection
-
     ''' <summary>
     ''' One command is shared by every insert, so its parameter values persist from one sale line to
     ''' the next. Set every parameter for each row, or the previous line's value will be written

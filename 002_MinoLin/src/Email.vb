@@ -20,7 +20,9 @@ Module Email
             add += ";" & GlobalData.cfgSettings.Read_Config_Value("Email/Addresses", "")
         End If
 
-        addresses = Split(add.Trim, ";")
+        ' Empty entries, such as the one after the ";" EmailOptions puts after every address, are
+        ' dropped before the format check.
+        addresses = add.Trim.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
 
         If addresses.Length < 1 Or add.Trim = "" Then
             GlobalData.cfgSettings.Write_Config_Value("Email", "Addresses", "")
@@ -53,7 +55,11 @@ Module Email
 
             Dim cess As New uk.co.obrimex.reg.MailService
             Try
+                ' One message per address through the mail service, as Test sends, headed with the
+                ' site and till the failed lines came from.
+                Dim strSite As String = Beltarix.Get_Email_Id()
                 For i = 0 To addresses.Length - 1
+                    cess.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", addresses(i), "Failed PLU Sales Notification", strSite & vbCrLf & vbCrLf & FailedItems, False)
                 Next
             Catch ex As Exception
                 Log.Write_Log("Failed to send notification email")
@@ -66,7 +72,9 @@ Module Email
         Load_Addresses()
         Dim cess As New uk.co.obrimex.reg.MailService
         Try
+            Dim strSite As String = Beltarix.Get_Email_Id()
             For i = 0 To addresses.Length - 1
+                cess.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", addresses(i), "Local Data Store Load Error", strSite & vbCrLf & vbCrLf & "The local data store could not be loaded and was moved to " & filename & vbCrLf & "Error: " & errormessage, False)
             Next
         Catch ex As Exception
             Log.Write_Log("Failed to send notification email")

@@ -19,7 +19,7 @@ Public Class EmailOptions
             lstAddresses.Items.Add(adds(i).Trim)
         Next
 
-        chkDisable.Checked = GlobalData.cfgSettings.Read_Config_Value("Email/FailedPluMessagesDisabled")
+        chkDisable.Checked = GlobalData.cfgSettings.Read_Config_Value("Email/FailedPluMessagesDisabled", False)
     End Sub
 
     Private Sub btnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddItem.Click

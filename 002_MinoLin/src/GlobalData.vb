@@ -124,8 +124,8 @@ Module GlobalData
 
         ' Runs only on machines where C:\TOUCH exists.
         If Directory.Exists("C:\TOUCH") Then
-            If Not Directory.Exists("C:\INNO") Then Directory.CreateDirectory("C:\TOUCH\INNO")
-            If Not Directory.Exists("C:\INNO\LIVEFEED") Then Directory.CreateDirectory("C:\TOUCH\INNO\LIVEFEED")
+            If Not Directory.Exists("C:\TOUCH\BELTARIX") Then Directory.CreateDirectory("C:\TOUCH\BELTARIX")
+            If Not Directory.Exists("C:\TOUCH\BELTARIX\LIVEFEED") Then Directory.CreateDirectory("C:\TOUCH\BELTARIX\LIVEFEED")
         End If
 
         Try

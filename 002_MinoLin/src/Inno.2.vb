@@ -1,6 +1,6 @@
 Imports System.Management
 
-Partial Module Inno
+Partial Module Beltarix
 
     Private dtSellAlt As DataTable
 

@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports System.Data.SqlClient
 
-Partial Module Inno
+Partial Module Beltarix
 
 #Region "Sales_Prepared_Statements"
     ''' <summary>
@@ -11,7 +11,6 @@ Partial Module Inno
     ''' </summary>
     Dim cmdTransactionSalesInsert As SqlCommand
     Dim cmdOperatorSalesInsert As SqlCommand
-    Dim cmdAllSalesInsert As SqlCommand
 
 #End Region
     ''' <summary>
@@ -262,9 +261,8 @@ Partial Module Inno
         Try
             m_Conn.Open()
         Catch ex As Exception
-            ' The log reads a TillCode column, which is not among the inserted columns, so the row
-            ' must also carry it. If it is missing, this handler throws instead of returning -1.
-            Write_Log("Failed to insert All sales record (" + dr("TillCode") + ")")
+            ' The log names the row's TillIdx, the till column every Touch_Allsales row carries.
+            Write_Log("Failed to insert All sales record (" + dr("TillIdx").ToString + ")")
             Write_Log("Message: " & ex.Message)
             Return -1
         End Try
@@ -275,12 +273,12 @@ Partial Module Inno
             ' A row that is already in the table counts as done and returns 0, as in the other
             ' push functions.
             If ex.Message.Contains("Violation of PRIMARY KEY") Then
-                Write_Log("Failed to insert All sales record (" + dr("TillCode") + ")")
+                Write_Log("Failed to insert All sales record (" + dr("TillIdx").ToString + ")")
                 m_Conn.Close()
                 Return 0
             End If
 
-            Write_Log("Failed to insert All sales record (" + dr("TillCode") + ")")
+            Write_Log("Failed to insert All sales record (" + dr("TillIdx").ToString + ")")
             Write_Log("Message: " & ex.Message)
             m_Conn.Close()
             Return -1

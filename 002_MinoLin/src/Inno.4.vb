@@ -10,7 +10,7 @@ Imports Newtonsoft.Json
 Imports System.Management.Instrumentation
 
 
-Partial Module Inno
+Partial Module Beltarix
 
 #Region "Constants"
 

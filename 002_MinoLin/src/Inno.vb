@@ -1,6 +1,6 @@
 Imports System.Data.SqlClient
 
-Partial Module Inno
+Partial Module Beltarix
     ''' <summary>
     ''' Every connection and data adapter in this module is built from this string, so it must be
     ''' set before the connection test or any waiting check runs.
@@ -194,6 +194,139 @@ Partial Module Inno
         cmdJobInsert.Parameters.Add("@Job_Date", SqlDbType.DateTime)
         cmdJobInsert.Parameters.Add("@Actioned", SqlDbType.Bit)
     End Sub
+
+    ''' <summary>
+    ''' Builds the connection string from the Beltarix settings, the shared connection and every
+    ''' command of this module, and the list of job types whose repeats are dropped. Nothing is
+    ''' opened here. Returns False, after logging, when any of it cannot be built.
+    ''' </summary>
+    Public Function Init_Beltarix() As Boolean
+        Try
+            ' Built as Verify.Test_Connection_Sql builds its string, from the keys FormConfigSql
+            ' saves.
+            m_ConnectionString = "Data Source=""" & cfgSettings.Read_Config_Value("Beltarix/Address", "localhost\garbevan") & """;" & _
+                                 IIf(cfgSettings.Read_Config_Value("Beltarix/Trusted", False), _
+                                         "Integrated Security=True;", _
+                                         "User Id=""" & cfgSettings.Read_Config_Value("Beltarix/Username", "TRAYAPP") & """;Password=""" & _
+                                         cfgSettings.Read_Coded_Value("Beltarix/Password", "PASSWORD_PLACEHOLDER") & """;") & _
+                                 "Database=" & Chr(34) & cfgSettings.Read_Config_Value("Beltarix/Catalog", "InnovateCentral") & Chr(34)
+
+            ' m_Conn comes first, because every command below is bound to it when built.
+            m_Conn = New SqlConnection(m_ConnectionString)
+
+            Init_Customer_Commands()
+            Init_Allsales_Commands()
+
+            ' Queue purges remove one job by its Job_Id once it has been actioned.
+            cmdJobPurge = New SqlCommand("DELETE FROM CES_SYNC_V3 WHERE Job_Id=@Idx", m_Conn)
+            cmdJobPurge.Parameters.Add("@Idx", SqlDbType.UniqueIdentifier)
+            cmdDeletePurge = New SqlCommand("DELETE FROM CES_DELETE_V3 WHERE Job_Id=@Idx", m_Conn)
+            cmdDeletePurge.Parameters.Add("@Idx", SqlDbType.UniqueIdentifier)
+            cmdStockPurge = New SqlCommand("DELETE FROM CES_STOCK_V3 WHERE Job_Id=@Idx", m_Conn)
+            cmdStockPurge.Parameters.Add("@Idx", SqlDbType.UniqueIdentifier)
+
+            ' Till_ECR stamps: the last update sent to the till, and the heartbeat with its period in
+            ' seconds.
+            cmdUpdateDate = New SqlCommand("UPDATE Till_ECR SET UpdateDate=GETDATE() WHERE TillIdx=@TillCode", m_Conn)
+            cmdUpdateDate.Parameters.Add("@TillCode", SqlDbType.UniqueIdentifier)
+            cmdUpdateHeartbeat = New SqlCommand("UPDATE Till_ECR SET Heartbeat=GETDATE(), HeartbeatPeriod=@Period WHERE TillIdx=@Till_Code", m_Conn)
+            cmdUpdateHeartbeat.Parameters.Add("@Till_Code", SqlDbType.UniqueIdentifier)
+            cmdUpdateHeartbeat.Parameters.Add("@Period", SqlDbType.Int)
+
+            ' New customers from this till are sent to every other till as a CUSTOMER job, in the
+            ' same columns cmdJobInsert fills.
+            cmdCustomerSync = New SqlCommand("INSERT INTO CES_SYNC_V3 ([Job_Id], [Till_Id], [Job_Type], [Job_date], [Actioned]) SELECT NEWID(), TillIdx, 'CUSTOMER', GETDATE(), 0 FROM Till_ECR WHERE ECR_TYPE=7 AND TillIdx<>@Till_Code", m_Conn)
+            cmdCustomerSync.Parameters.Add("@Till_Code", SqlDbType.UniqueIdentifier)
+
+            ' PLU sales go to the same columns as PluSalesInputTableAdapter's INSERT; a line that
+            ' cannot be posted goes to the failed table with the server's message.
+            Dim strPluColumns As String = "[RecordKey], [Till_Code], [PLU], [SalesDate], [Quantity], [Value], [Desc], [VatCode], [RefundReason], [DiscountAmount], [DiscountReason], [MixAmount], [MixMatch], [SerialNumber], [CMIXMATCHID], [Freetext3], [OperatorId], [TransactionNumber], [VoidReason]"
+            Dim strPluValues As String = "@RecordKey, @TillCode, @Plu, @SalesDate, @Qty, @Val, @Desc, @VatCode, @RefundReason, @DiscountAmount, @DiscountReason, @MixAmount, @MixMatch, @SerialNumber, @CMIXMATCHID, @FREETEXT3, @OPERATORID, @TransactionNumber, @VoidReason"
+            cmdPluSalesInsert = New SqlCommand("INSERT INTO Touch_Plu_Sales_Input_V4 (" & strPluColumns & ") VALUES (" & strPluValues & ")", m_Conn)
+            cmdFailedPlu = New SqlCommand("INSERT INTO Failed_Touch_Plu_Sales (" & strPluColumns & ", [ErrorMessage]) VALUES (" & strPluValues & ", @ErrorMessage)", m_Conn)
+            For Each cmd As SqlCommand In New SqlCommand() {cmdPluSalesInsert, cmdFailedPlu}
+                cmd.Parameters.Add("@RecordKey", SqlDbType.Char)
+                cmd.Parameters.Add("@TillCode", SqlDbType.UniqueIdentifier)
+                cmd.Parameters.Add("@Plu", SqlDbType.VarChar)
+                cmd.Parameters.Add("@SalesDate", SqlDbType.DateTime)
+                cmd.Parameters.Add("@Qty", SqlDbType.Decimal, 11, 4)
+                cmd.Parameters.Add("@Val", SqlDbType.Money)
+                cmd.Parameters.Add("@Desc", SqlDbType.VarChar)
+                cmd.Parameters.Add("@VatCode", SqlDbType.Int)
+                cmd.Parameters.Add("@RefundReason", SqlDbType.Int)
+                cmd.Parameters.Add("@DiscountAmount", SqlDbType.Money)
+                cmd.Parameters.Add("@DiscountReason", SqlDbType.Int)
+                cmd.Parameters.Add("@MixAmount", SqlDbType.Money)
+                cmd.Parameters.Add("@MixMatch", SqlDbType.Int)
+                cmd.Parameters.Add("@SerialNumber", SqlDbType.VarChar)
+                cmd.Parameters.Add("@CMIXMATCHID", SqlDbType.VarChar)
+                cmd.Parameters.Add("@FREETEXT3", SqlDbType.NChar)
+                cmd.Parameters.Add("@OPERATORID", SqlDbType.VarChar)
+                cmd.Parameters.Add("@TransactionNumber", SqlDbType.VarChar)
+                cmd.Parameters.Add("@VoidReason", SqlDbType.Int)
+            Next
+            cmdFailedPlu.Parameters.Add("@ErrorMessage", SqlDbType.VarChar)
+
+            ' The failed-record adapter gets its SELECT text from Failed_Tills or
+            ' Distinct_Failed_Tills before each fill.
+            daFailedRecords = New SqlDataAdapter("", m_ConnectionString)
+            cmdFailedDelete = New SqlCommand("DELETE FROM Failed_Touch_Plu_Sales WHERE RecordKey=@RecordKey", m_Conn)
+            cmdFailedDelete.Parameters.Add("@RecordKey", SqlDbType.Char)
+            cmdCheckBarcode = New SqlCommand("SELECT COUNT(*) FROM Touch_Sell WHERE Barcode=@Barcode", m_Conn)
+            cmdCheckBarcode.Parameters.Add("@Barcode", SqlDbType.VarChar)
+
+            cmdTransactionSalesInsert = New SqlCommand("INSERT INTO Touch_Transaction_Sales_Input_V3 ([RecordKey], [TillCode], [SubItemNumber], [SalesDate], [Quantity], [Value], [TransactionNumber]) VALUES (@RecordKey, @TillCode, @SubItemNumber, @SalesDate, @Qty, @Val, @TransactionNumber)", m_Conn)
+            cmdOperatorSalesInsert = New SqlCommand("INSERT INTO Touch_Operator_Sales_Input_V3 ([RecordKey], [TillCode], [OperatorId], [SubItemNumber], [SalesDate], [Quantity], [Value], [TransactionNumber]) VALUES (@RecordKey, @TillCode, @OperatorId, @SubItemNumber, @SalesDate, @Qty, @Val, @TransactionNumber)", m_Conn)
+            For Each cmd As SqlCommand In New SqlCommand() {cmdTransactionSalesInsert, cmdOperatorSalesInsert}
+                cmd.Parameters.Add("@RecordKey", SqlDbType.Char)
+                cmd.Parameters.Add("@TillCode", SqlDbType.UniqueIdentifier)
+                cmd.Parameters.Add("@SubItemNumber", SqlDbType.Int)
+                cmd.Parameters.Add("@SalesDate", SqlDbType.DateTime)
+                cmd.Parameters.Add("@Qty", SqlDbType.Decimal, 11, 4)
+                cmd.Parameters.Add("@Val", SqlDbType.Money)
+                cmd.Parameters.Add("@TransactionNumber", SqlDbType.VarChar)
+            Next
+            cmdOperatorSalesInsert.Parameters.Add("@OperatorId", SqlDbType.VarChar)
+
+            cmdEODInsert = New SqlCommand("INSERT INTO Touch_EODTenderDeclarations ([CUNIQUEID], [TillIdx], [dtDateTime], [nBranch], [nTerminal], [cOperator], [nEodref], [nTender], [cTender], [nDeclared], [nExpected], [lTotals], [dtLastedit], [cEodId], [dDated]) VALUES (@CUNIQUEID, @TillIdx, @dtDateTime, @nBranch, @nTerminal, @cOperator, @nEodref, @nTender, @cTender, @nDeclared, @nExpected, @lTotals, @dtLastedit, @cEodId, @dDated)", m_Conn)
+            cmdEODInsert.Parameters.Add("@CUNIQUEID", SqlDbType.VarChar, 10)
+            cmdEODInsert.Parameters.Add("@TillIdx", SqlDbType.UniqueIdentifier)
+            cmdEODInsert.Parameters.Add("@dtDateTime", SqlDbType.DateTime)
+            cmdEODInsert.Parameters.Add("@nBranch", SqlDbType.Int)
+            cmdEODInsert.Parameters.Add("@nTerminal", SqlDbType.Int)
+            cmdEODInsert.Parameters.Add("@cOperator", SqlDbType.VarChar, 20)
+            cmdEODInsert.Parameters.Add("@nEodref", SqlDbType.Int)
+            cmdEODInsert.Parameters.Add("@nTender", SqlDbType.Int)
+            cmdEODInsert.Parameters.Add("@cTender", SqlDbType.VarChar, 20)
+            cmdEODInsert.Parameters.Add("@nDeclared", SqlDbType.Decimal, 12, 2)
+            cmdEODInsert.Parameters.Add("@nExpected", SqlDbType.Decimal, 12, 2)
+            cmdEODInsert.Parameters.Add("@lTotals", SqlDbType.Bit)
+            cmdEODInsert.Parameters.Add("@dtLastedit", SqlDbType.DateTime)
+            cmdEODInsert.Parameters.Add("@cEodId", SqlDbType.VarChar, 10)
+            cmdEODInsert.Parameters.Add("@dDated", SqlDbType.Date)
+
+            ' DENDDATE stays NULL for a shift that is not complete.
+            cmdOperatorTimeAndAttendance = New SqlCommand("INSERT INTO Touch_OperatorsTimeAndAttendance ([CUNIQUEID], [TillIdx], [COPERATOR], [DSTARTDATE], [DENDDATE], [LCOMPLETE], [LAUTOOFF], [DTLASTEDIT]) VALUES (@CUNIQUEID, @TillIdx, @COPERATOR, @DSTARTDATE, @DENDDATE, @LCOMPLETE, @LAUTOOFF, @DTLASTEDIT)", m_Conn)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@CUNIQUEID", SqlDbType.VarChar, 10)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@TillIdx", SqlDbType.UniqueIdentifier)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@COPERATOR", SqlDbType.VarChar, 20)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@DSTARTDATE", SqlDbType.DateTime)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@DENDDATE", SqlDbType.DateTime)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@LCOMPLETE", SqlDbType.Bit)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@LAUTOOFF", SqlDbType.Bit)
+            cmdOperatorTimeAndAttendance.Parameters.Add("@DTLASTEDIT", SqlDbType.DateTime)
+
+            ' Every job type Process_Jobs handles reloads its whole table, so one waiting job of a
+            ' type is enough and Remove_Duplicate_Jobs purges the rest.
+            JOBNAMES = New String() {"TAX", "SUPPLIER", "DEPARTMENT", "GROUP", "PLU", "UPDATE", "QUESTION", "CONDIMENT", "SALESUNIT", "PRICESHIFT", "SCREEN", "OPENPRICE", "OPERATOR", "MIXMATCH", "CUSTOMER", "CUSTOMERGRP", "CUSTOMERGROUP", "LOCATION", "REASON", "CURRENCY", "COMMISSION", "LOYALTY", "DISPLAY", "RECEIPT", "TENDER", "HOTCODE", "CHALKBOARD", "POSTSALE", "CHARGESHEET", "ENQUIRYDISPLAY", "STOCKLEVELS", "MENU"}
+        Catch ex As Exception
+            Log.Write_Log("Failed to initialise Beltarix connection")
+            Log.Write_Log("Message: " & ex.Message)
+            Return False
+        End Try
+
+        Return True
+    End Function
 
     ''' <summary>
     ''' Opens a separate short-lived connection only to prove the connection string works. m_Conn is

@@ -127,7 +127,7 @@ Module TrayAppLog
             If GlobalData.cfgSettings.Read_Config_Value("Logging/TrayApplog", 0) = 1 Then
                 Log.Write_Log("  Assembling log data")
             End If
-            Dim mSiteName As String = GlobalData.cfgSettings.Read_Config_Value("Inno/Address", "localhost\garbevan")
+            Dim mSiteName As String = GlobalData.cfgSettings.Read_Config_Value("Beltarix/Address", "localhost\garbevan")
             If GlobalData.cfgSettings.Read_Config_Value("Logging/TrayApplog", 0) = 1 Then
                 Log.Write_Log("  Creating Till Info")
             End If
@@ -136,7 +136,7 @@ Module TrayAppLog
             ' throws, or when the till lookup fails.
             Dim mTillCode As String = "Undefined Till Id"
             Try
-                mTillCode = Inno.Get_Till_Info(New Guid(GlobalData.cfgSettings.Read_Config_Value("Touch/TillId", "")))
+                mTillCode = Beltarix.Get_Till_Info(New Guid(GlobalData.cfgSettings.Read_Config_Value("Touch/TillId", "")))
             Catch ex As Exception
 
             End Try
@@ -239,7 +239,7 @@ Module TrayAppLog
 
                 logUpdate = newservice.LogUpdate( _
                         GlobalData.ApplicationUniqueId, _
-                        GlobalData.cfgSettings.Read_Config_Value("Inno/Address", "localhost\garbevan"), _
+                        GlobalData.cfgSettings.Read_Config_Value("Beltarix/Address", "localhost\garbevan"), _
                         mTillCode, _
                         mVersionNo, _
                         mMSInfo, _

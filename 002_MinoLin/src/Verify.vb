@@ -5,7 +5,7 @@ Module Verify
 
     Public Sub Verify_Settings()
 
-        If Inno.Test_Connection() = False Then
+        If Beltarix.Test_Connection() = False Then
 
         End If
 
@@ -33,7 +33,7 @@ Module Verify
     Public Function Test_Connection_Sales() As Boolean
         Try
             ' Same open-and-close test against the Livefeed folder.
-            Using OleConnection As New OleDb.OleDbConnection("provider=vfpoledb.1;Data Source=""C:\Touch\Inno\Livefeed"";Password="""";" & " Collating Sequence=MACHINE")
+            Using OleConnection As New OleDb.OleDbConnection("provider=vfpoledb.1;Data Source=""C:\Touch\Beltarix\Livefeed"";Password="""";" & " Collating Sequence=MACHINE")
                 OleConnection.Open()
                 OleConnection.Close()
                 OleConnection.Dispose()
@@ -45,21 +45,21 @@ Module Verify
     End Function
 
     ''' <summary>
-    ''' Returns True only when the server opens and the query fills. On success InnoTills is
+    ''' Returns True only when the server opens and the query fills. On success BeltarixTills is
     ''' reloaded with the ECR_TYPE 7 tills that Verify_Linkage and Verify_Linkages read.
     ''' </summary>
     Public Function Test_Connection_Sql() As Boolean
         Try
 
-            ' Inno/Trusted selects Windows authentication; otherwise the configured user and coded
+            ' Beltarix/Trusted selects Windows authentication; otherwise the configured user and coded
             ' password are used. Values are wrapped in double quotes so separators inside them do
             ' not split the string.
-            Dim mConnection As String = "Data Source=""" & GlobalData.cfgSettings.Read_Config_Value("Inno/Address", "localhost\garbevan") & """;" & _
-                                        IIf(GlobalData.cfgSettings.Read_Config_Value("Inno/Trusted", False), _
+            Dim mConnection As String = "Data Source=""" & GlobalData.cfgSettings.Read_Config_Value("Beltarix/Address", "localhost\garbevan") & """;" & _
+                                        IIf(GlobalData.cfgSettings.Read_Config_Value("Beltarix/Trusted", False), _
                                                 "Integrated Security=True;", _
-                                                "User Id=""" & GlobalData.cfgSettings.Read_Config_Value("Inno/Username", "TRAYAPP") & """;Password=""" & _
-                                                GlobalData.cfgSettings.Read_Coded_Value("Inno/Password", "PASSWORD_PLACEHOLDER") & """;") & _
-                                        "Database=" & Chr(34) & GlobalData.cfgSettings.Read_Config_Value("Inno/Catalog", "InnovateCentral") & Chr(34)
+                                                "User Id=""" & GlobalData.cfgSettings.Read_Config_Value("Beltarix/Username", "TRAYAPP") & """;Password=""" & _
+                                                GlobalData.cfgSettings.Read_Coded_Value("Beltarix/Password", "PASSWORD_PLACEHOLDER") & """;") & _
+                                        "Database=" & Chr(34) & GlobalData.cfgSettings.Read_Config_Value("Beltarix/Catalog", "InnovateCentral") & Chr(34)
 
             Using SqlCon As New SqlConnection(mConnection)
                 SqlCon.Open()
@@ -67,11 +67,11 @@ Module Verify
 
 
                 'fill config data from SQL
-                GlobalData.GlobalDataset.InnoTills.Clear()
+                GlobalData.GlobalDataset.BeltarixTills.Clear()
                 ' Cleared before the fill, so a failed query leaves the table empty rather than
                 ' holding earlier rows.
-                GlobalData.GlobalDataset.InnoTills.AcceptChanges()
-                SqlDa.Fill(GlobalData.GlobalDataset, "InnoTills")
+                GlobalData.GlobalDataset.BeltarixTills.AcceptChanges()
+                SqlDa.Fill(GlobalData.GlobalDataset, "BeltarixTills")
 
                 SqlCon.Close()
                 SqlCon.Dispose()
@@ -86,12 +86,12 @@ Module Verify
 
     ''' <summary>
     ''' True when some till has a TIllIdx equal to the configured Touch/TillId and UseSerial 0; an
-    ''' empty InnoTills gives False.
+    ''' empty BeltarixTills gives False.
     ''' </summary>
     Public Function Verify_Linkage() As Boolean
 
         Dim result As Boolean = False
-        For Each mTill As DataSet1.InnoTillsRow In GlobalData.GlobalDataset.InnoTills
+        For Each mTill As DataSet1.BeltarixTillsRow In GlobalData.GlobalDataset.BeltarixTills
             If mTill("TIllIdx").ToString = GlobalData.cfgSettings.Read_Config_Value("Touch/TillId", "") And mTill("UseSerial") = 0 Then
                 result = True
             End If
@@ -100,11 +100,11 @@ Module Verify
     End Function
 
     ''' <summary>
-    ''' The third field of each TillLinks child must name a till present in InnoTills. Entries
+    ''' The third field of each TillLinks child must name a till present in BeltarixTills. Entries
     ''' without exactly three fields are skipped, and a missing TillLinks node gives True.
     ''' </summary>
     Public Function Verify_Linkages() As Boolean
-        Dim mData As New DataView(GlobalData.GlobalDataset.InnoTills)
+        Dim mData As New DataView(GlobalData.GlobalDataset.BeltarixTills)
         GlobalData.cfgSettings.Get_First_Node("TillLinks")
 
         If Not IsNothing(GlobalData.cfgSettings.nodeConfig) Then
