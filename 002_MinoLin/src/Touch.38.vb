@@ -330,12 +330,14 @@ Retry:
                     If Not Beltarix.Push_Sales_Records() Then
                         Exit Sub
                     End If
+                    Email.Send_Mail(file.Name, Not Beltarix.bHasFailed)
                 Else
                     Failed_Files.Add(file.Name)
                     '* Perform file moves
                     Perform_File_Moves()
                     Failed_Files = New Collection
                     Completed_Files = New Collection
+                    Email.Send_Mail(file.Name, False)
 
                     ' The next save writes whatever the local copy holds, so it starts from a
                     ' fresh load rather than the state this failed import left.
