@@ -70,7 +70,7 @@ Public Class StartTests
             Assert.True(form1.TimerHeartbeat.Enabled AndAlso form1.TimerStock.Enabled)
         Finally
             form1.Close()
-            If kept IsNot Nothing Then File.WriteAllText(settings, kept)
+            If kept IsNot Nothing Then File.WriteAllText(settings, kept) Else File.Delete(settings)
         End Try
         Assert.False(MinoLin.GlobalData.cfgStatus.Read_Config_Value("TRAYAPP/ACTIVE", True))
     End Sub
@@ -163,7 +163,9 @@ Public Class StartTests
                     options.btnSubmit.PerformClick()
                 End Sub)
         End Using
-        Assert.Equal("first@site.example;second@site.example;", MinoLin.GlobalData.cfgSettings.Read_Config_Value("Email/Addresses", ""))
+        ' Submit saves the settings file.
+        Dim saved As New MinoLin.ConfigFile(MinoLin.GlobalData.cfgSettings.CurrentPath, "Settings")
+        Assert.Equal("first@site.example;second@site.example;", saved.Read_Config_Value("Email/Addresses", ""))
     End Sub
 
 End Class

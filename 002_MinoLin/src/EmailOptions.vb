@@ -60,6 +60,7 @@ Public Class EmailOptions
 
         GlobalData.cfgSettings.Write_Config_Value("Email", "Addresses", add)
         GlobalData.cfgSettings.Write_Config_Value("Email", "FailedPluMessagesDisabled", chkDisable.Checked)
+        GlobalData.cfgSettings.Save_Config_File()
         Me.Visible = False
     End Sub
 
