@@ -145,4 +145,16 @@ Public Class SqlServerTests
         Assert.Equal(1, Scalar("MinoLinHeartbeat", "SELECT COUNT(*) FROM Till_ECR WHERE Heartbeat IS NULL"))
     End Sub
 
+    <Fact>
+    Public Sub Customer_Sync_Queues_A_Customer_Job_For_Every_Other_Till()
+        New_Database("MinoLinCustomers", "CREATE TABLE Till_ECR (TillIdx uniqueidentifier PRIMARY KEY, Till_Code nvarchar(20), ECR_TYPE int);" &
+            "CREATE TABLE CES_SYNC_V3 (Job_Id uniqueidentifier PRIMARY KEY, Till_Id uniqueidentifier, Job_Type nvarchar(20), Job_date datetime, Actioned bit);" &
+            "INSERT INTO Till_ECR VALUES (@t, 'T1', 7); INSERT INTO Till_ECR VALUES (@o, 'T2', 7); INSERT INTO Till_ECR VALUES (NEWID(), 'B1', 1)")
+
+        MinoLin.Beltarix.Customer_Sync(TillId)
+
+        Assert.Equal(1, Scalar("MinoLinCustomers", "SELECT COUNT(*) FROM CES_SYNC_V3"))
+        Assert.Equal(1, Scalar("MinoLinCustomers", "SELECT COUNT(*) FROM CES_SYNC_V3 WHERE Till_Id=@o AND Job_Type='CUSTOMER' AND Actioned=0"))
+    End Sub
+
 End Class
