@@ -179,6 +179,7 @@ Public Class Form1
 
     Private Sub TimerHeartbeat_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerHeartbeat.Tick
         Dim lastPush As String
+        Dim tillId As Guid = Guid.Empty
 
         TimerHeartbeat.Enabled = False
         If bBusy Then
@@ -190,8 +191,10 @@ Public Class Form1
         ' Keeps the daily log fresh, which the watchdog checks.
         Log.KeepAlive()
 
+        ' A till not yet chosen still sends the tray log, which Update_Heartbeat does first.
+        Guid.TryParse(cfgSettings.Read_Config_Value("Touch/TillId", ""), tillId)
         Try
-            Update_Heartbeat(New Guid(cfgSettings.Read_Config_Value("Touch/TillId", "")), cfgSettings.Read_Config_Value("General/Heartbeat", 300))
+            Update_Heartbeat(tillId, cfgSettings.Read_Config_Value("General/Heartbeat", 300))
         Catch ex As Exception
             Log.Write_Log("Heartbeat failed: " & ex.Message)
         End Try
