@@ -18,7 +18,9 @@ Module ProcessControl
     Sub Start_Process()
         Dim app As String
 
-        app = System.Windows.Forms.Application.StartupPath & "\MinoLin.exe"
+        ' Joined by Path.Combine, so that Mono (where "\" is no separator) takes the program's own folder
+        ' as MinoLin's application folder and finds its assemblies and .config there.
+        app = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "MinoLin.exe")
 
         Diagnostics.Process.Start(app)
     End Sub
