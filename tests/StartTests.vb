@@ -168,4 +168,24 @@ Public Class StartTests
         Assert.Equal("first@site.example;second@site.example;", saved.Read_Config_Value("Email/Addresses", ""))
     End Sub
 
+    <Fact>
+    Public Sub Open_Log_Starts_The_Days_Log_And_Purges_Logs_Older_Than_PurgeDays()
+        Use_Settings("<General><PurgeDays>7</PurgeDays></General>")
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "logs-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(folder & "/Logs")
+        Dim kept As String = folder & "/Logs/" & Format(Date.Now.AddDays(-7), "yyyy-MM-dd") & ".log"
+        Dim purged As String = folder & "/Logs/" & Format(Date.Now.AddDays(-8), "yyyy-MM-dd") & ".log"
+        File.WriteAllText(kept, "")
+        File.WriteAllText(purged, "")
+        MinoLin.GlobalData.GlobalDataPath = folder
+
+        MinoLin.Log.Open_Log()
+        MinoLin.Log.Write_Log("started")
+        MinoLin.Log.Close_Log()
+
+        Assert.True(File.Exists(kept))
+        Assert.False(File.Exists(purged))
+        Assert.EndsWith(": started", File.ReadAllText(folder & "/Logs/" & Format(Date.Now, "yyyy-MM-dd") & ".log").Trim)
+    End Sub
+
 End Class
