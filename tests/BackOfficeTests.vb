@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports System.Reflection
 
 ' The back-office rules MinoLin's jobs rest on that run without a server: duplicate job removal, the
@@ -85,39 +84,6 @@ Public Class BackOfficeTests
         Assert.True(v("1.1.0.0") > v("1.0.99999.99999"))
         Assert.True(v("2.0.0.0") > v("1.99.99999.99999"))
         Assert.Equal(v("1.2.3.4"), v("1.2.3.4"))
-    End Sub
-
-    <Fact>
-    Public Sub Auto_Update_Waiting_Asks_For_The_Top_Of_The_Configured_Band_Then_For_Global()
-        New_Settings().Write_Coded_Value("UPDATES", "PRIORITY", "23")
-        ' A listener on this machine answers every UpgradeCheck with "no update" and notes the
-        ' priority asked for.
-        Dim port As Integer = 0
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start() : port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port : probe.Stop()
-        Dim listener As New Net.HttpListener
-        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
-        listener.Start()
-        MinoLin.My.MySettings.Default("MinoLin_UpgradeService_InnoUpgradeService") = "http://127.0.0.1:" & port & "/"
-        Dim asked As New List(Of String)
-        Dim server As Threading.Tasks.Task = Threading.Tasks.Task.Run(
-            Sub()
-                For n As Integer = 1 To 2
-                    Dim ctx As Net.HttpListenerContext = listener.GetContext()
-                    Dim request As String = New StreamReader(ctx.Request.InputStream).ReadToEnd()
-                    asked.Add(Text.RegularExpressions.Regex.Match(request, "<priority>(\d+)</priority>").Groups(1).Value)
-                    Dim reply As Byte() = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0"" encoding=""utf-8""?><soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><UpgradeCheckResponse xmlns=""http://www.obrimex.co.uk/""><UpgradeCheckResult>|0|||||</UpgradeCheckResult></UpgradeCheckResponse></soap:Body></soap:Envelope>")
-                    ctx.Response.ContentType = "text/xml; charset=utf-8"
-                    ctx.Response.OutputStream.Write(reply, 0, reply.Length)
-                    ctx.Response.Close()
-                Next
-            End Sub)
-        Try
-            Assert.False(MinoLin.AutoUpdate.Auto_Update_Waiting())
-            Assert.Equal(New String() {"29", "999"}, asked.ToArray())
-        Finally
-            listener.Stop()
-        End Try
     End Sub
 
     <Fact>

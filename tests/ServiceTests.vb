@@ -62,6 +62,16 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub Auto_Update_Waiting_Asks_For_The_Top_Of_The_Configured_Priority_Band()
+        ' Priority 23 is in the band 21-29, whose updates are listed at 29.
+        List_Update(29, "99.0.0.2")
+        MinoLin.GlobalData.cfgSettings.Write_Coded_Value("UPDATES", "PRIORITY", "23")
+
+        Assert.True(MinoLin.AutoUpdate.Auto_Update_Waiting())
+        Assert.Equal(29, MinoLin.AutoUpdate.nAutoPriority)
+    End Sub
+
+    <Fact>
     Public Sub Nothing_Waits_When_None_Or_Only_This_Version_Is_Listed_And_A_Missing_File_Is_Not_Fetched()
         Dim priority As Integer = New Random().Next(1000, 1000000)
         MinoLin.GlobalData.cfgSettings.Write_Coded_Value("UPDATES", "PRIORITY", CStr(priority))
