@@ -86,6 +86,25 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
+    Public Sub Update_Tick_Leaves_A_Waiting_Job_Queued_When_The_Till_Connection_Does_Not_Open()
+        New_Database("MinoLinTillClosed", "CREATE TABLE CES_SYNC_V3 (Job_Id uniqueidentifier PRIMARY KEY, Till_Id uniqueidentifier, Job_Type nvarchar(20), Job_date datetime, Actioned bit);" &
+            "INSERT INTO CES_SYNC_V3 VALUES (NEWID(), @t, 'TAX', GETDATE(), 0)")
+        Directory.CreateDirectory(MinoLin.GlobalData.GlobalDataPath & "/Logs")
+        MinoLin.Log.Open_Log()
+
+        ' The update timer's tick, as Form1 handles it; there is no till data folder here.
+        Using form1 As New MinoLin.Form1
+            GetType(System.Windows.Forms.Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form1.TimerUpdate, {EventArgs.Empty})
+        End Using
+        MinoLin.Log.Close_Log()
+
+        Dim logText As String = File.ReadAllText(MinoLin.GlobalData.GlobalDataPath & "/Logs/" & Format(Date.Now, "yyyy-MM-dd") & ".log")
+        Assert.Contains("Beltarix Pos path Not found", logText)
+        Assert.DoesNotContain("Processing Job", logText)
+        Assert.Equal(1, Scalar("MinoLinTillClosed", "SELECT COUNT(*) FROM CES_SYNC_V3 WHERE Till_Id=@t AND Actioned=0"))
+    End Sub
+
+    <Fact>
     Public Sub Deletes_And_Stocks_Waiting_Answer_For_This_Till_Only()
         New_Database("MinoLinQueues", "CREATE TABLE CES_DELETE_V3 (Job_Id uniqueidentifier PRIMARY KEY, Till_Id uniqueidentifier, Job_Type nvarchar(20), Job_date datetime);" &
             "CREATE TABLE CES_STOCK_V3 (Job_Id uniqueidentifier PRIMARY KEY, TillCode uniqueidentifier, Job_date datetime);" &

@@ -347,6 +347,7 @@ Partial Module Beltarix
                     'Update Stocks for all stores
                     Log.Write_Log("Processing Job " & iJobNo.ToString & " update stock levels created on " & Format(dr.Item("Job_Date"), "yyyy-MM-dd") & " at " & Format(dr.Item("Job_Date"), "HH:mm"))
                     If Process_All_Stocks_Job() Then
+                        If Touch.Set_Lockdown() Then Touch.StockLevelReindex() : Touch.Remove_Lockdown()
                         Log.Write_Log("Job " & iJobNo.ToString & " update Stock Levels completed successfully")
                         Purge_Job(dr.Item("Job_Id"))
                     Else

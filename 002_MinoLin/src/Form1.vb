@@ -5,8 +5,8 @@
 Public Class Form1
 
     ' Set while a tick's work runs. Log.Write_Log calls Application.DoEvents, so another timer
-    ' can fire in the middle of a job; the waiting checks share one m_ds, so that tick waits for
-    ' its next turn instead.
+    ' can fire in the middle of a job; the waiting checks share one m_ds, so that tick tries
+    ' again a second later instead.
     Private bBusy As Boolean = False
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -61,7 +61,7 @@ Public Class Form1
         Notify_Status("DATA", bResult)
         Log.Write_Log("Touch data connection = " & bResult.ToString)
         ' The table versions can only be read once the till data opens.
-        If bResult Then Check_PLU_Version()
+        If bResult Then With_Till_Connection(AddressOf Check_PLU_Version)
 
         bResult = Test_Connection_Sales()
         Notify_Status("SALES", bResult)
@@ -79,6 +79,18 @@ Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Runs till work with the till connection open, and closes it after, also when the work throws.
+    ''' When Open_Connection fails (it logs why) the work is not started and waits for the next tick.
+    ''' </summary>
+    Private Sub With_Till_Connection(ByVal work As Action)
+        Try
+            If Open_Connection() Then work()
+        Finally
+            Close_Connection()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The interval is read again on every restart, so General settings saved since apply from
     ''' the next run.
     ''' </summary>
@@ -87,10 +99,18 @@ Public Class Form1
         tmr.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' A busy tick comes back in a second; its full interval starts again only after its work has run.
+    ''' </summary>
+    Private Sub Retry_Timer(ByVal tmr As Timer)
+        tmr.Interval = 1000
+        tmr.Enabled = True
+    End Sub
+
     Private Sub TimerUpdate_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerUpdate.Tick
         TimerUpdate.Enabled = False
         If bBusy Then
-            Restart_Timer(TimerUpdate, "General/UpdateFrequency", 300)
+            Retry_Timer(TimerUpdate)
             Return
         End If
         bBusy = True
@@ -111,13 +131,13 @@ Public Class Form1
         End Try
 
         Try
-            If Jobs_Waiting() Then Process_Jobs()
+            If Jobs_Waiting() Then With_Till_Connection(AddressOf Process_Jobs)
         Catch ex As Exception
             Log.Write_Log("Jobs failed: " & ex.Message)
         End Try
 
         Try
-            If Deletes_Waiting() Then Process_Deletes()
+            If Deletes_Waiting() Then With_Till_Connection(AddressOf Process_Deletes)
         Catch ex As Exception
             Log.Write_Log("Deletes failed: " & ex.Message)
         End Try
@@ -144,7 +164,7 @@ Public Class Form1
     Private Sub TimerSales_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerSales.Tick
         TimerSales.Enabled = False
         If bBusy Then
-            Restart_Timer(TimerSales, "General/SalesFrequency", 120)
+            Retry_Timer(TimerSales)
             Return
         End If
         bBusy = True
@@ -162,13 +182,13 @@ Public Class Form1
     Private Sub TimerStock_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerStock.Tick
         TimerStock.Enabled = False
         If bBusy Then
-            Restart_Timer(TimerStock, "General/StockFrequency", 900)
+            Retry_Timer(TimerStock)
             Return
         End If
         bBusy = True
 
         Try
-            If Stocks_Waiting() Then Process_Stocks()
+            If Stocks_Waiting() Then With_Till_Connection(AddressOf Process_Stocks)
         Catch ex As Exception
             Log.Write_Log("Stocks failed: " & ex.Message)
         End Try
@@ -183,7 +203,7 @@ Public Class Form1
 
         TimerHeartbeat.Enabled = False
         If bBusy Then
-            Restart_Timer(TimerHeartbeat, "General/Heartbeat", 300)
+            Retry_Timer(TimerHeartbeat)
             Return
         End If
         bBusy = True
