@@ -305,8 +305,11 @@ Partial Module Beltarix
             cmdEODInsert.Parameters.Add("@cEodId", SqlDbType.VarChar, 10)
             cmdEODInsert.Parameters.Add("@dDated", SqlDbType.Date)
 
-            ' DENDDATE stays NULL for a shift that is not complete.
-            cmdOperatorTimeAndAttendance = New SqlCommand("INSERT INTO Touch_OperatorsTimeAndAttendance ([CUNIQUEID], [TillIdx], [COPERATOR], [DSTARTDATE], [DENDDATE], [LCOMPLETE], [LAUTOOFF], [DTLASTEDIT]) VALUES (@CUNIQUEID, @TillIdx, @COPERATOR, @DSTARTDATE, @DENDDATE, @LCOMPLETE, @LAUTOOFF, @DTLASTEDIT)", m_Conn)
+            ' DENDDATE stays NULL for a shift that is not complete. Process_TAT sends every shift on
+            ' each run, so a shift already sent is updated (its end is only known later), not added again.
+            cmdOperatorTimeAndAttendance = New SqlCommand("UPDATE Touch_OperatorsTimeAndAttendance SET [COPERATOR]=@COPERATOR, [DSTARTDATE]=@DSTARTDATE, [DENDDATE]=@DENDDATE, [LCOMPLETE]=@LCOMPLETE, [LAUTOOFF]=@LAUTOOFF, [DTLASTEDIT]=@DTLASTEDIT WHERE [CUNIQUEID]=@CUNIQUEID AND [TillIdx]=@TillIdx; " &
+                "INSERT INTO Touch_OperatorsTimeAndAttendance ([CUNIQUEID], [TillIdx], [COPERATOR], [DSTARTDATE], [DENDDATE], [LCOMPLETE], [LAUTOOFF], [DTLASTEDIT]) SELECT @CUNIQUEID, @TillIdx, @COPERATOR, @DSTARTDATE, @DENDDATE, @LCOMPLETE, @LAUTOOFF, @DTLASTEDIT " &
+                "WHERE NOT EXISTS (SELECT 1 FROM Touch_OperatorsTimeAndAttendance WHERE [CUNIQUEID]=@CUNIQUEID AND [TillIdx]=@TillIdx)", m_Conn)
             cmdOperatorTimeAndAttendance.Parameters.Add("@CUNIQUEID", SqlDbType.VarChar, 10)
             cmdOperatorTimeAndAttendance.Parameters.Add("@TillIdx", SqlDbType.UniqueIdentifier)
             cmdOperatorTimeAndAttendance.Parameters.Add("@COPERATOR", SqlDbType.VarChar, 20)
