@@ -1,5 +1,5 @@
-' The typed DataSets: DataSet2 is the sales store LocalDataStore.xml of T10, DataSet1 holds the tills
-' tables that FormConfigLinkages (T5) binds.
+' The typed DataSets: DataSet2 is the sales store LocalDataStore.xml of the sales
+' import, DataSet1 holds the tills tables that the Touch POS linkages form (FormConfigLinkages) binds.
 Public Class DataSetTests
 
     <Fact>

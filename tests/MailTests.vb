@@ -1,4 +1,4 @@
-' T10 notice: Email.Send_Mail sends the sales-file notice through the SMTP relay. .ci/run starts one
+' The sales-file notice: Email.Send_Mail sends the sales-file notice through the SMTP relay. .ci/run starts one
 ' (aiosmtpd, keeping a maildir) and maps the relay's host name to this machine.
 Public Class MailTests
 

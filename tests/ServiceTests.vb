@@ -1,9 +1,9 @@
 Imports System.Linq
 Imports System.Xml.Linq
 
-' T11, T12, T15: MinoLin's own calls to the vendor's services, answered by the stand-in
-' (stubs/RegistrationService), which must be running on 127.0.0.1:REGSERVICE_PORT (18080) with its
-' folder at REGSERVICE_DIR (/tmp/ci-regservice).
+' The tray log, the mail service and the software update: MinoLin's own calls to the vendor's
+' services, answered by the stand-in (stubs/RegistrationService), which must be running on
+' 127.0.0.1:REGSERVICE_PORT (18080) with its folder at REGSERVICE_DIR (/tmp/ci-regservice).
 Public Class ServiceTests
 
     Private ReadOnly ServiceDir As String = If(Environment.GetEnvironmentVariable("REGSERVICE_DIR"), "/tmp/ci-regservice")

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' T1-T6: MinoLin's start through its main form Form1, and the settings forms its tray menu opens.
+' MinoLin's start through its main form Form1, and the settings forms its tray menu opens.
 ' Needs a display (Xvfb) and MONO_IOMAP=all. No test passes FormEngineer: saving stays behind it.
 Public Class StartTests
 

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' T10 sales, till side (module Touch). Visual FoxPro OleDb and C:\ folders do not work here, so
+' The sales import, till side (module Touch). Visual FoxPro OleDb and C:\ folders do not work here, so
 ' these tests follow the rules the sales import rests on through Touch's own routines: which till
 ' a sales file belongs to (TillLinks), the record keys, the sales-date modes and where a processed
 ' file is copied. Needs MONO_IOMAP=all and a display (Xvfb), as Log.Write_Log calls DoEvents.

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' M1: the watchdog (InnoTrayMonitor) keeps MinoLin running. Needs a display (Xvfb) and MONO_IOMAP=all.
+' The watchdog (InnoTrayMonitor) keeps MinoLin running. Needs a display (Xvfb) and MONO_IOMAP=all.
 Public Class WatchdogTests
 
     Private ReadOnly DataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "/CES Software/MinoLin"

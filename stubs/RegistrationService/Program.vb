@@ -189,7 +189,6 @@ Module Program
 
         If File.Exists(listFile) Then
             For Each line As String In File.ReadAllLines(listFile)
-                If line.Trim() = "" OrElse line.TrimStart().StartsWith("#") Then Continue For
                 Dim fields() As String = line.Split({"|"c}, 6)
                 If fields.Length < 6 Then Continue For
                 If String.Compare(fields(0).Trim(), app, True) <> 0 Then Continue For

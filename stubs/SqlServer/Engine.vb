@@ -202,9 +202,9 @@ Friend Class Engine
     Public Sub Execute(ByVal sql As String, ByVal args As Dictionary(Of String, Object), ByVal results As List(Of StatementResult))
         Dim toks As List(Of Tok) = Lex(sql)
         Dim words As List(Of Tok) = Significant(toks)
-        If words.Count >= 2 AndAlso (words(0).Is_Word("CREATE") OrElse words(0).Is_Word("ALTER")) AndAlso (words(1).Is_Word("PROCEDURE") OrElse words(1).Is_Word("PROC")) Then
+        If words.Count >= 2 AndAlso words(0).Is_Word("CREATE") AndAlso (words(1).Is_Word("PROCEDURE") OrElse words(1).Is_Word("PROC")) Then
             ' A procedure is the only statement of its batch: the rest of the batch is its body.
-            Create_Procedure(toks, words(0).Is_Word("ALTER"))
+            Create_Procedure(toks)
             results.Add(New StatementResult)
             Return
         End If
@@ -228,9 +228,6 @@ Friend Class Engine
 
         If w0 = "EXEC" OrElse w0 = "EXECUTE" Then
             Exec_Statement(words, 1, args, results)
-        ElseIf words.Count = 1 AndAlso words(0).Kind = "w"c AndAlso Procedure_Exists(words(0).Text) Then
-            ' A batch may name a procedure without EXEC.
-            Exec_Statement(words, 0, args, results)
         ElseIf w0 = "SET" Then
             results.Add(New StatementResult)
         ElseIf w0 = "CREATE" AndAlso w1 = "DATABASE" Then
@@ -244,11 +241,6 @@ Friend Class Engine
             If file Is Nothing Then Throw New TdsError(3701, 11, "Cannot drop the database '" & words(2).Name & "', because it does not exist or you do not have permission.")
             SqliteConnection.ClearAllPools()
             System.IO.File.Delete(file)
-            results.Add(New StatementResult)
-        ElseIf w0 = "DROP" AndAlso (w1 = "PROCEDURE" OrElse w1 = "PROC") Then
-            Dim name As String = words(words.Count - 1).Name
-            If Not Procedure_Exists(name) Then Throw New TdsError(3701, 11, "Cannot drop the procedure '" & name & "', because it does not exist or you do not have permission.")
-            Run("DELETE FROM __procedures WHERE name=@name", New Dictionary(Of String, Object) From {{"@name", name}}, "DELETE")
             results.Add(New StatementResult)
         ElseIf w0 = "CREATE" AndAlso w1 = "TABLE" Then
             Run(Translate_Create_Table(stmt), args, w0)
@@ -581,11 +573,6 @@ Friend Class Engine
 
 #Region "Procedures"
 
-    Private Function Procedure_Exists(ByVal name As String) As Boolean
-        If name.Equals("sp_databases", StringComparison.OrdinalIgnoreCase) Then Return True
-        Return Load_Procedure(name) IsNot Nothing
-    End Function
-
     ''' <summary>{params, body} of a procedure the database holds, or Nothing.</summary>
     Private Function Load_Procedure(ByVal name As String) As String()
         Using cmd As New SqliteCommand("SELECT params, body FROM __procedures WHERE name=@name", m_Conn)
@@ -602,7 +589,7 @@ Friend Class Engine
     End Function
 
     ''' <summary>CREATE PROCEDURE name [@p type [= default], ...] AS body.</summary>
-    Private Sub Create_Procedure(ByVal toks As List(Of Tok), ByVal isAlter As Boolean)
+    Private Sub Create_Procedure(ByVal toks As List(Of Tok))
         Dim sig As List(Of Tok) = Significant(toks)
         Dim k As Integer = 2
         If k + 1 < sig.Count AndAlso sig(k + 1).Text = "." Then k += 2
@@ -615,30 +602,20 @@ Friend Class Engine
         Next
         If asTok Is Nothing Then Throw New TdsError(156, 15, "Incorrect syntax near the keyword 'AS'.")
         Dim body As String = Join(toks.Skip(toks.IndexOf(asTok) + 1)).Trim()
-        Dim exists As Boolean = Load_Procedure(name) IsNot Nothing
-        If exists AndAlso Not isAlter Then Throw New TdsError(2714, 16, "There is already an object named '" & name & "' in the database.")
-        If Not exists AndAlso isAlter Then Throw New TdsError(208, 16, "Invalid object name '" & name & "'.")
+        If Load_Procedure(name) IsNot Nothing Then Throw New TdsError(2714, 16, "There is already an object named '" & name & "' in the database.")
         Dim args As New Dictionary(Of String, Object) From {{"@name", name}, {"@params", String.Join(",", params)}, {"@body", body}}
         Run("CREATE TABLE IF NOT EXISTS __procedures (name TEXT PRIMARY KEY COLLATE NOCASE, params TEXT, body TEXT)", args, "CREATE")
-        Run("INSERT OR REPLACE INTO __procedures (name, params, body) VALUES (@name, @params, @body)", args, "INSERT")
+        Run("INSERT INTO __procedures (name, params, body) VALUES (@name, @params, @body)", args, "INSERT")
     End Sub
 
-    ''' <summary>EXEC name arg, @p = arg, ...: the arguments are literals, NULL or the batch's parameters.</summary>
+    ''' <summary>EXEC name arg, arg, ...: the arguments are literals, NULL or the batch's parameters.</summary>
     Private Sub Exec_Statement(ByVal words As List(Of Tok), ByVal k As Integer, ByVal args As Dictionary(Of String, Object), ByVal results As List(Of StatementResult))
         If k + 1 < words.Count AndAlso words(k + 1).Text = "." Then k += 2
         Dim name As String = words(k).Name
         Dim positional As New List(Of Object)
-        Dim named As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         Dim j As Integer = k + 1
         While j < words.Count
-            Dim paramName As String = Nothing
-            If j + 1 < words.Count AndAlso words(j).Text.StartsWith("@") AndAlso words(j + 1).Text = "=" Then
-                paramName = words(j).Text
-                j += 2
-            End If
-            Dim negative As Boolean = False
-            If j < words.Count AndAlso words(j).Text = "-" Then negative = True : j += 1
-            If j < words.Count AndAlso words(j).Is_Word("N") AndAlso j + 1 < words.Count AndAlso words(j + 1).Kind = "s"c Then j += 1
+            If words(j).Is_Word("N") AndAlso j + 1 < words.Count AndAlso words(j + 1).Kind = "s"c Then j += 1
             If j >= words.Count Then Throw New TdsError(102, 15, "Incorrect syntax near '" & name & "'.")
             Dim t As Tok = words(j)
             Dim value As Object
@@ -646,7 +623,7 @@ Friend Class Engine
                 value = t.Text.Substring(1, t.Text.Length - 2).Replace("''", "'")
             ElseIf t.Kind = "n"c Then
                 Dim n As Long
-                If Long.TryParse(t.Text, n) Then value = If(negative, -n, n) Else value = If(negative, -1, 1) * Double.Parse(t.Text, CultureInfo.InvariantCulture)
+                If Long.TryParse(t.Text, n) Then value = n Else value = Double.Parse(t.Text, CultureInfo.InvariantCulture)
             ElseIf t.Is_Word("NULL") Then
                 value = DBNull.Value
             ElseIf t.Text.StartsWith("@") AndAlso args.ContainsKey(t.Text) Then
@@ -654,11 +631,11 @@ Friend Class Engine
             Else
                 Throw New TdsError(102, 15, "Incorrect syntax near '" & t.Text & "'.")
             End If
-            If paramName Is Nothing Then positional.Add(value) Else named(paramName) = value
+            positional.Add(value)
             j += 1
             If j < words.Count AndAlso words(j).Text = "," Then j += 1
         End While
-        Execute_Procedure(name, positional, named, results)
+        Execute_Procedure(name, positional, New Dictionary(Of String, Object), results)
     End Sub
 
     ''' <summary>Runs sp_databases or a procedure the database holds.</summary>
