@@ -227,7 +227,7 @@ Friend Class Engine
         Dim w1 As String = If(words.Count > 1, words(1).Text.ToUpperInvariant(), "")
 
         If w0 = "EXEC" OrElse w0 = "EXECUTE" Then
-            Exec_Statement(words, 1, args, results)
+            Exec_Statement(words, args, results)
         ElseIf w0 = "SET" Then
             results.Add(New StatementResult)
         ElseIf w0 = "CREATE" AndAlso w1 = "DATABASE" Then
@@ -609,14 +609,14 @@ Friend Class Engine
     End Sub
 
     ''' <summary>EXEC name arg, arg, ...: the arguments are literals, NULL or the batch's parameters.</summary>
-    Private Sub Exec_Statement(ByVal words As List(Of Tok), ByVal k As Integer, ByVal args As Dictionary(Of String, Object), ByVal results As List(Of StatementResult))
+    Private Sub Exec_Statement(ByVal words As List(Of Tok), ByVal args As Dictionary(Of String, Object), ByVal results As List(Of StatementResult))
+        Dim k As Integer = 1
         If k + 1 < words.Count AndAlso words(k + 1).Text = "." Then k += 2
         Dim name As String = words(k).Name
         Dim positional As New List(Of Object)
         Dim j As Integer = k + 1
         While j < words.Count
             If words(j).Is_Word("N") AndAlso j + 1 < words.Count AndAlso words(j + 1).Kind = "s"c Then j += 1
-            If j >= words.Count Then Throw New TdsError(102, 15, "Incorrect syntax near '" & name & "'.")
             Dim t As Tok = words(j)
             Dim value As Object
             If t.Kind = "s"c Then
