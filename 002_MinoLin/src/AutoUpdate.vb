@@ -241,6 +241,10 @@ Module AutoUpdate
             Return True
 
         Catch ex As Exception
+            ' The log may already be closed for the setup, so it is opened again to record why.
+            Log.Close_Log()
+            Log.Open_Log()
+            Log.Write_Log("Failed to apply update: " & ex.Message)
 
         End Try
 
@@ -280,6 +284,10 @@ Module AutoUpdate
             Return True
 
         Catch ex As Exception
+            ' The log may already be closed for the setup, so it is opened again to record why.
+            Log.Close_Log()
+            Log.Open_Log()
+            Log.Write_Log("Failed to apply update: " & ex.Message)
 
         End Try
 
@@ -318,6 +326,10 @@ Module AutoUpdate
             Return True
 
         Catch ex As Exception
+            ' The log may already be closed for the setup, so it is opened again to record why.
+            Log.Close_Log()
+            Log.Open_Log()
+            Log.Write_Log("Failed to apply update: " & ex.Message)
 
         End Try
 
@@ -356,7 +368,7 @@ Module AutoUpdate
     Public Function Get_File(ByVal SourceFilename As String, ByVal DestinationFilename As String)
 
         Dim ChunkSize As Integer
-        Dim FileSys As FileStream
+        Dim FileSys As FileStream = Nothing
 
         Try
             Dim InnoSvc As New UpgradeService.InnoUpgradeService
@@ -382,6 +394,8 @@ Module AutoUpdate
         Catch ex As Exception
             Return False
 
+        Finally
+            If FileSys IsNot Nothing Then FileSys.Close()
         End Try
 
         Return True
