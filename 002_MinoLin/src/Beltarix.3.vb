@@ -93,6 +93,7 @@ Partial Module Beltarix
         ds.Dispose()
         nCount = 1
         da = New SqlDataAdapter("SELECT Touch_ScreenTitles.* FROM Touch_ScreenTitles INNER JOIN Till_ECR ON Till_ECR.KeyboardLink_TillIdx=Touch_ScreenTitles.TillIdx WHERE Till_Ecr.TilliDX='" + TillId.ToString + "'", m_ConnectionString)
+        da.SelectCommand.CommandTimeout = GlobalData.cfgSettings.Read_Config_Value("Timeouts/ReadCommand", 300)
         Try
             ds = New DataSet
             da.Fill(ds, "Touch_ScreenTitles")
