@@ -149,7 +149,7 @@ Partial Module Beltarix
                         ' so a failed job stays queued. Job_Id must hold a Guid, since it is
                         ' converted to Purge_Delete's Guid parameter. The purge result is not
                         ' checked in any branch: a failed purge is only logged inside
-                        ' Purge_Delete, and not at all if the open fails.
+                        ' Purge_Delete.
                         Log.Write_Log("Job " + Job_Index.ToString + " delete Operator completed successfully")
 
                         ' Purge the record
@@ -441,12 +441,14 @@ Partial Module Beltarix
         cmdDeletePurge.Parameters("@Idx").Value = JobIdx
 
         Try
-            ' If the open fails, this returns False with no log entry. Process_Deletes does not
+            ' If the open fails, this logs the job id and returns False. Process_Deletes does not
             ' read the return value.
             m_Conn.Open()
 
         Catch ex As Exception
             ' failed to open the SQL database
+            Log.Write_Log("Failed to purge Delete (Job Id = " + JobIdx.ToString)
+            Log.Write_Log("Message: " + ex.Message)
             Return False
         End Try
 
