@@ -320,7 +320,12 @@ Partial Module Beltarix
 
                 Try
 
-                    cmdPluSalesInsert.ExecuteScalar()
+                    ' A record already on the server from an earlier run is not inserted again.
+                    If Not Does_Item_Exist("SELECT COUNT(*) FROM Touch_Plu_Sales_Input_V4 WHERE RecordKey=@p0", dtFailed.Rows(count)("RecordKey")) Then
+
+                        cmdPluSalesInsert.ExecuteScalar()
+
+                    End If
 
                     ' The failed record is deleted only after the insert succeeds. If the insert
                     ' throws, the delete is skipped and the record stays for a later day.
@@ -637,15 +642,21 @@ Partial Module Beltarix
 
         'Do customer sync
 
-        If bNewCustomer Then
+        Try
 
-            ' The sync runs only when at least one customer, card or address was added. TillId
-            ' must hold a GUID string, or New Guid throws.
-            Customer_Sync(New Guid(cfgSettings.Read_Config_Value("Touch/TillId", "")))
+            If bNewCustomer Then
 
-        End If
+                ' The sync runs only when at least one customer, card or address was added. TillId
+                ' must hold a GUID string, or New Guid throws.
+                Customer_Sync(New Guid(cfgSettings.Read_Config_Value("Touch/TillId", "")))
 
-        m_Conn.Close()
+            End If
+
+        Finally
+
+            m_Conn.Close()
+
+        End Try
 
 
     End Sub
