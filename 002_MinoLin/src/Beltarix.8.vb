@@ -8,9 +8,9 @@ Partial Module Beltarix
     Dim cmdEODInsert As SqlCommand
 
     ''' <summary>
-    ''' Returns True when the row is inserted, or when the insert raises a SqlException with the
-    ''' error code checked below. Returns False when the connection cannot be opened or closed. The
-    ''' reader must already be on a row.
+    ''' Returns True when the row is inserted, or when the insert raises a duplicate-key SqlException
+    ''' (already sent). Returns False when the connection cannot be opened or closed, or on another
+    ''' SqlException. The reader must already be on a row.
     ''' </summary>
     Public Function Import_Eod_Record(ByRef dr As OleDb.OleDbDataReader, ByVal tillidx As System.Guid) As Boolean
 
@@ -25,7 +25,8 @@ Partial Module Beltarix
             Log.Write_Log("Message: " & ex.Message)
             Return lSuccess
         End Try
-        ' Only SqlException is caught here. Any other SQL error returns False without a log line.
+        ' A SqlException other than a duplicate key returns False without a log line. Any other
+        ' exception closes the connection and is thrown on.
         Try
             Log.KeepAlive()
             cmdEODInsert.Parameters("@CUNIQUEID").Value = dr("cuniqueid")
@@ -47,10 +48,13 @@ Partial Module Beltarix
             lSuccess = True
         Catch sex As SqlException
             Application.DoEvents()
-            If sex.ErrorCode = -2146232060 Then
+            If sex.Number = 2627 OrElse sex.Number = 2601 Then
                 ' It has already been sent
                 lSuccess = True
             End If
+        Catch ex As Exception
+            m_Conn.Close()
+            Throw
         End Try
         Try
             ' A failed close returns False even when the insert succeeded.
@@ -94,6 +98,9 @@ Partial Module Beltarix
             lSuccess = True
         Catch sex As SqlException
             Application.DoEvents()
+        Catch ex As Exception
+            m_Conn.Close()
+            Throw
         End Try
         Try
             m_Conn.Close()
