@@ -295,6 +295,7 @@ Public Class ConfigFile
         If m_bOpen Then
             Try
                 Append_Node_path(SectionValue, KeyValue, NewValue)
+                Return True
             Catch exm As Exception
                 Return False
             End Try
