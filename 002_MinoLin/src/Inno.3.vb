@@ -94,14 +94,12 @@ Partial Module Beltarix
         Try
             m_Conn.Open()
         Catch ex As Exception
-            ' OperatorId.ToString runs only while logging a failure. A Nothing OperatorId makes
-            ' this handler throw instead of returning -1.
             Write_Log("Failed to insert Operator sales record (" & TillCode & ")," &
                      "(" & Format(SalesDate, "yyyy-MM-dd HH-mm-ss") & ")," &
                      "(" & ItemNumber.ToString & ")," &
                      "(" & Qty.ToString & ")," &
                      "(" & Value.ToString & ")," &
-                     "(" & OperatorId.ToString & ")")
+                     "(" & OperatorId & ")")
             Write_Log("Message: " & ex.Message)
             Return -1
         End Try
@@ -117,7 +115,7 @@ Partial Module Beltarix
                           "(" & ItemNumber.ToString & ")," &
                           "(" & Qty.ToString & ")," &
                           "(" & Value.ToString & ")," &
-                          "(" & OperatorId.ToString & ")")
+                          "(" & OperatorId & ")")
                 m_Conn.Close()
                 Return 0
             End If
@@ -127,7 +125,7 @@ Partial Module Beltarix
                      "(" & ItemNumber.ToString & ")," &
                      "(" & Qty.ToString & ")," &
                      "(" & Value.ToString & ")," &
-                     "(" & OperatorId.ToString & ")")
+                     "(" & OperatorId & ")")
             Write_Log("Message: " & ex.Message)
             m_Conn.Close()
 
