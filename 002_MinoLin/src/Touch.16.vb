@@ -413,7 +413,7 @@ Partial Module Touch
         cmdCustomerSearchFullUpdate.Parameters.Add(New OleDbParameter("dtlastedit", OleDbType.DBTimeStamp, 0, ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "dtlastedit", DataRowVersion.Current, False, Nothing))
         cmdCustomerSearchFullUpdate.Parameters.Add(New OleDbParameter("id", OleDbType.Char, 0, ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "id", DataRowVersion.Current, False, Nothing))
 
-        cmdCustomerSearchFullFind = New OleDbCommand("DELETE FROM `customersearchfullname` WHERE `id`=?", m_conn)
+        cmdCustomerSearchFullFind = New OleDbCommand("SELECT COUNT(*) FROM `customersearchfullname` WHERE `id`=?", m_conn)
         cmdCustomerSearchFullFind.Parameters.Add("id", OleDbType.Char, 0)
 
         'Delete
