@@ -410,6 +410,9 @@ Partial Module Touch
                     Application.DoEvents()
                     retries = retries - 1
                     If retries > 0 Then
+                        ' Clearing count sends the retry back through the number lookup and
+                        ' this update by barcode or number.
+                        count = 0
                         Continue Do
                     End If
                     Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
