@@ -26,7 +26,7 @@ Partial Module Touch
             For Each dr As DataRow In dt.Rows
                 ' Counts from 1 so the log gives the failing row's line number.
                 i += 1
-                cmdAltInsert.Parameters("mastersku").Value = UCase(Barcode)
+                cmdAltInsert.Parameters("mastersku").Value = UCase(Barcode).Trim
                 cmdAltInsert.Parameters("altsku").Value = UCase(dr("altsku"))
                 cmdAltInsert.Parameters("prilev").Value = dr("Prilev")
                 cmdAltInsert.Parameters("dtlastEDIT").Value = Date.Now
