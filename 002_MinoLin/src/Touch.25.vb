@@ -414,9 +414,11 @@ Partial Module Touch
 
                     Catch exception As Exception
                         ' Same retry rule as the unique-id update: any exception costs one attempt
-                        ' from the shared budget before Continue While restarts the loop.
+                        ' from the shared budget before Continue While restarts the loop. count is
+                        ' cleared so the next pass repeats the barcode or plu_number lookup.
                         System.Windows.Forms.Application.DoEvents()
                         attempts -= 1
+                        count = 0
                         If attempts > 0 Then
                             Continue While
                         End If
