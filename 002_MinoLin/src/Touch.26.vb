@@ -220,7 +220,7 @@ Partial Module Touch
             If Trim("" & dr("Barcode")) = "" Then
                 cmdPLUFindID.Parameters("Plu").Value = UCase(dr("plu_number").ToString)
             Else
-                cmdPLUFindID.Parameters("Plu").Value = UCase(dr("Barcode"))
+                cmdPLUFindID.Parameters("Plu").Value = UCase(Trim(Mid(Encode_String(dr("Barcode"), 14), 1, 14)))
             End If
 
             Try
