@@ -220,7 +220,7 @@ Partial Module Touch
         Dim cnt As Integer
         Dim retries As Integer = 20
         Try
-            cnt = cmdChargeFind.ExecuteScalar()
+            cnt = cmdTitleFindNew.ExecuteScalar()
         Catch ex As Exception
             Log.Write_Log("Failed to execute find command for row " & rownum.ToString & " error=" & ex.Message)
             Process_Title_Records_Old = False
