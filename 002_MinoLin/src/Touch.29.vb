@@ -154,6 +154,7 @@ Partial Module Touch
     ''' </summary>
     Public Function Process_CustomerGroup_Record(ByVal dr As DataRow, ByVal rownum As Integer) As Boolean
         Dim count As Integer
+        Dim countID As Integer
         Dim retry As Integer
 
         cmdCustomerGroupFind.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
@@ -212,13 +213,13 @@ Partial Module Touch
                 cmdCustomerGroupFindID.Parameters("cgroupid").Value = UCase(dr("cgroupid"))
                 ' A failure of this find is not retried and ends the row.
                 Try
-                    count = cmdCustomerGroupFindID.ExecuteScalar
+                    countID = cmdCustomerGroupFindID.ExecuteScalar
                 Catch ex As Exception
                     Log.Write_Log("Failed to execute find ID command for row " & rownum.ToString & " error=" & ex.Message)
                     Return False
                 End Try
 
-                If count > 0 Then
+                If countID > 0 Then
                     Try
 
                         ' Relinks a local group that has the same group id but a different unique
