@@ -231,6 +231,7 @@ RetryRecord:
                 Catch ex As Exception
                     Application.DoEvents()
                     trycount -= 1
+                    reccount = 0
                     If trycount > 0 Then GoTo RetryRecord
                     Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
                     Return False
