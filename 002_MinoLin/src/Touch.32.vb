@@ -187,6 +187,7 @@ Partial Module Touch
                 ' must be the target record's number in Comm_Rates. If no record has that number,
                 ' nothing changes and the function still returns True. The command is rebuilt on
                 ' every attempt.
+                If cmdCommRateUpdate IsNot Nothing Then cmdCommRateUpdate.Dispose()
                 cmdCommRateUpdate = New OleDb.OleDbCommand("UPDATE `Comm_Rates` SET `FROM_AMT`=?, `TO_AMT`=?, `RATE`=? WHERE RECNO()=" & rownum.ToString(), m_conn)
                 ' OLE DB fills ? placeholders by position, so these three must be added in the
                 ' same order as the SET list.
