@@ -141,6 +141,7 @@ Partial Module Touch
                 ' The row is chosen by RECNO() rather than a key column, so LineNumber must be the
                 ' record position in CustDisp. An update that matches no record still returns
                 ' True.
+                If cmdDisplayUpdate IsNot Nothing Then cmdDisplayUpdate.Dispose()
                 cmdDisplayUpdate = New OleDbCommand("UPDATE `CustDisp` SET `Message`=? WHERE RECNO()=?", m_conn)
                 ' ToString turns a DBNull message into an empty string, so a null message clears
                 ' the display line.
@@ -171,6 +172,7 @@ Partial Module Touch
             Try
                 ' As with CustDisp, LineNumber selects the record by RECNO(), and parameters must
                 ' follow the order Text, NSize, LineNumber.
+                If cmdReceiptUpdate IsNot Nothing Then cmdReceiptUpdate.Dispose()
                 cmdReceiptUpdate = New OleDbCommand("UPDATE `Receipt` SET `Text`=?, `NSize`=? WHERE RECNO()=?", m_conn)
                 cmdReceiptUpdate.Parameters.AddWithValue("Text", dr("ReceiptText").ToString)
                 cmdReceiptUpdate.Parameters.AddWithValue("NSize", dr("NSize"))
@@ -200,6 +202,7 @@ Partial Module Touch
                 ' The yes/no flags are written into the SQL text as literal 1 or 0 and take no
                 ' placeholder. Turning one of them into "?" means adding its parameter at the
                 ' matching position below.
+                If cmdTenderUpdate IsNot Nothing Then cmdTenderUpdate.Dispose()
                 cmdTenderUpdate = New OleDbCommand("UPDATE `Tenders` SET `TENDER`=?, " _
                 & "`LOWAMOUNT`=?, " _
                 & "`HIGHAMOUNT`=?, " _
