@@ -518,8 +518,8 @@ Partial Module Touch
         cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("lwghtbcode", OleDb.OleDbType.Boolean, 0, ParameterDirection.Input, 0, 0, "lwghtbcode", DataRowVersion.Current, False, Nothing))
         ' First of the text parameters, in the same position as desc in the column list.
         cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("desc", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "desc", DataRowVersion.Current, False, Nothing))
-        cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("supp", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "desc", DataRowVersion.Current, False, Nothing))
-        cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("suppcode", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "desc", DataRowVersion.Current, False, Nothing))
+        cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("supp", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "supp", DataRowVersion.Current, False, Nothing))
+        cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("suppcode", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "suppcode", DataRowVersion.Current, False, Nothing))
         cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("followon", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "followon", DataRowVersion.Current, False, Nothing))
         cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("comment1", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "comment1", DataRowVersion.Current, False, Nothing))
         cmdPLUInsert.Parameters.Add(New OleDb.OleDbParameter("comment2", OleDb.OleDbType.Char, 0, ParameterDirection.Input, 0, 0, "comment2", DataRowVersion.Current, False, Nothing))
