@@ -540,8 +540,8 @@ Partial Module Touch
 		' opens the block of text columns that this INSERT keeps at the end. Code that fills
 		' parameters by index has to use the insert's own positions.
 		cmdPLUInsertOld.Parameters.Add(New System.Data.OleDb.OleDbParameter("desc", System.Data.OleDb.OleDbType.Char, 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "desc", System.Data.DataRowVersion.Current, False, Nothing))
-		cmdPLUInsertOld.Parameters.Add(New System.Data.OleDb.OleDbParameter("supp", System.Data.OleDb.OleDbType.Char, 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "desc", System.Data.DataRowVersion.Current, False, Nothing))
-		cmdPLUInsertOld.Parameters.Add(New System.Data.OleDb.OleDbParameter("suppcode", System.Data.OleDb.OleDbType.Char, 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "desc", System.Data.DataRowVersion.Current, False, Nothing))
+		cmdPLUInsertOld.Parameters.Add(New System.Data.OleDb.OleDbParameter("supp", System.Data.OleDb.OleDbType.Char, 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "supp", System.Data.DataRowVersion.Current, False, Nothing))
+		cmdPLUInsertOld.Parameters.Add(New System.Data.OleDb.OleDbParameter("suppcode", System.Data.OleDb.OleDbType.Char, 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "suppcode", System.Data.DataRowVersion.Current, False, Nothing))
 		' followon is index 113 here, moved from between pshift6 and bonus in the updates to the
 		' text block.
 		cmdPLUInsertOld.Parameters.Add(New System.Data.OleDb.OleDbParameter("followon", System.Data.OleDb.OleDbType.Char, 0, System.Data.ParameterDirection.Input, CType(0, Byte), CType(0, Byte), "followon", System.Data.DataRowVersion.Current, False, Nothing))
