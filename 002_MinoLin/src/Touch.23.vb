@@ -236,11 +236,11 @@ Partial Module Touch
             'did not find the record with same ID so try number
             If Trim("" & dr.Item("Barcode")) = "" Then
                 ' The number lookup takes its value from the same column the write uses:
-                ' plu_number when the barcode is blank, otherwise Barcode. Both are uppercased
-                ' here.
+                ' plu_number when the barcode is blank, otherwise the barcode cut as it is stored.
+                ' Both are uppercased here.
                 cmdPLUFindID.Parameters("Plu").Value = UCase(dr.Item("plu_number").ToString)
             Else
-                cmdPLUFindID.Parameters("Plu").Value = UCase(dr.Item("Barcode"))
+                cmdPLUFindID.Parameters("Plu").Value = UCase(Trim(Mid(Auxfunctions.Encode_String(dr.Item("Barcode"), 14), 1, 14)))
             End If
 
             Try

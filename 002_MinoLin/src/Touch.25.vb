@@ -239,13 +239,11 @@ Partial Module Touch
 
             Else
                 ' The second lookup key is the barcode if it is non-blank, else plu_number,
-                ' upper-cased either way. The lookup uses the barcode as it stands, while the plu
-                ' value written below goes through Encode_String. Keep both forms in mind when
-                ' changing either one.
+                ' upper-cased either way. The barcode is cut as the plu value written below is.
                 If Trim("" & dr("Barcode")) = "" Then
                     cmdPLUFindID.Parameters("Plu").Value = UCase(dr("plu_number").ToString)
                 Else
-                    cmdPLUFindID.Parameters("Plu").Value = UCase(dr("Barcode"))
+                    cmdPLUFindID.Parameters("Plu").Value = UCase(Trim(Mid(Encode_String(dr("Barcode"), 14), 1, 14)))
                 End If
                 ' Doesn't exist get ID1
                 Try

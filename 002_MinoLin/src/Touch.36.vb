@@ -202,7 +202,7 @@ Partial Module Touch
 				Return False
 			End Try
 		Else
-			cmdPLUFindID.Parameters("Plu").Value = UCase(dr("ID_CODE"))
+			cmdPLUFindID.Parameters("Plu").Value = UCase(Trim(Mid(Encode_String(CStr(dr("ID_CODE")), 14), 1, 14)))
 			Try
 				count = CInt(cmdPLUFindID.ExecuteScalar())
 			Catch ex As Exception
