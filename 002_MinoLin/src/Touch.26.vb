@@ -44,10 +44,11 @@ Partial Module Touch
             Write_Log("Failed to execute find command for row " + rownum.ToString + " error=" + ex.Message)
             Return False
         End Try
-        ' A retry re-enters the loop here with plu_id as it was last set, and nothing resets it.
-        ' After a failed update plu_id is still positive, so the retry skips both lookups. After a
-        ' failed insert it is zero, so the barcode or item-number lookup runs again first, and a
-        ' row that exists by then is updated rather than inserted a second time.
+        ' A retry re-enters the loop here with plu_id as it was last set. After a failed update by
+        ' unique id plu_id is still positive, so the retry skips both lookups. After a failed
+        ' update by barcode it is cleared, and after a failed insert it is zero, so the barcode or
+        ' item-number lookup runs again first, and a row that exists by then is updated rather
+        ' than inserted a second time.
         Do While True
             ' Only a positive id counts as found; 0 means the lookup returned no row.
             If plu_id > 0 Then
@@ -370,6 +371,7 @@ Partial Module Touch
                 Catch ex As Exception
                     Application.DoEvents()
                     attempt = attempt - 1
+                    plu_id = 0
                     If attempt > 0 Then Continue Do
                     Write_Log("Failed to update row " + rownum.ToString + " error=" + ex.Message)
                     Return False

@@ -242,6 +242,7 @@ Partial Module Touch
                 Catch ex As Exception
                     System.Windows.Forms.Application.DoEvents()
                     cnt -= 1
+                    department = 0
                     If cnt > 0 Then
                         Continue Do
                     End If

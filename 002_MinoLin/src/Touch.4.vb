@@ -123,6 +123,7 @@ Partial Module Touch
                 Catch ex As Exception
                     System.Windows.Forms.Application.DoEvents()
                     cnt -= 1
+                    found = 0
                     If cnt > 0 Then
                         Continue Do
                     End If

@@ -201,6 +201,7 @@ Partial Module Touch
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
+                    found = 0
                     If retries > 0 Then Continue Do
                     Log.Write_Log("Failed to update row " & rownum.ToString & " error=" & ex.Message)
                     Return False
