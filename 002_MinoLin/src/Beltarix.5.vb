@@ -89,12 +89,13 @@ Partial Module Beltarix
         cmdJobPurge.Parameters("@Idx").Value = JobIdx
 
         Try
-            ' If the open fails, this returns False with no log entry; only the return value shows
-            ' it.
+            ' If the open fails, this logs the job id and returns False.
             m_Conn.Open()
 
         Catch ex As Exception
             ' failed to open the SQL database
+            Log.Write_Log("Failed to purge Job (Job Id = " + JobIdx.ToString)
+            Log.Write_Log("Message: " + ex.Message)
             Return False
         End Try
 

@@ -46,6 +46,8 @@ Partial Module Beltarix
         Try
             m_Conn.Open()
         Catch ex As Exception
+            Log.Write_Log("Failed to purge Stock Job (Job Id = " & StockIdx.ToString)
+            Log.Write_Log("Message: " & ex.Message)
             Return False
         End Try
 
