@@ -138,17 +138,21 @@ Public Class SqlServerTests
     End Sub
 
     <Fact>
-    Public Sub Push_Failed_Records_Reposts_A_Failed_Row_Once_Its_Barcode_Exists()
+    Public Sub Push_Failed_Records_Reposts_A_Failed_Row_Once_Its_Barcode_Exists_And_Clears_One_Already_Sent()
         Dim cfg As MinoLin.ConfigFile = New_Database("MinoLinFailed", "CREATE TABLE Touch_Sell (Barcode varchar(20)); INSERT INTO Touch_Sell VALUES ('5000001');" &
             "CREATE TABLE Touch_Plu_Sales_Input_V4 (" & SalesColumns & "); CREATE TABLE Failed_Touch_Plu_Sales (" & SalesColumns & ", ErrorMessage varchar(200));" &
+            "INSERT INTO Touch_Plu_Sales_Input_V4 (RecordKey, Till_Code, PLU, Value) VALUES ('F3', @t, '5000001', 1);" &
+            "INSERT INTO Failed_Touch_Plu_Sales (RecordKey, Till_Code, PLU, SalesDate, Quantity, Value, [Desc], VatCode, RefundReason, DiscountAmount, DiscountReason, MixAmount, MixMatch, VoidReason) VALUES ('F3', @t, '5000001', GETDATE(), 1, 1, 'Coffee', 1, 0, 0, 0, 0, 0, 0);" &
             "INSERT INTO Failed_Touch_Plu_Sales (RecordKey, Till_Code, PLU, SalesDate, Quantity, Value, [Desc], VatCode, RefundReason, DiscountAmount, DiscountReason, MixAmount, MixMatch, VoidReason) VALUES ('F1', @t, '5000001', GETDATE(), 1, 2.5, 'Coffee', 1, 0, 0, 0, 0, 0, 0);" &
             "INSERT INTO Failed_Touch_Plu_Sales (RecordKey, Till_Code, PLU, SalesDate, Quantity, Value, [Desc], VatCode, RefundReason, DiscountAmount, DiscountReason, MixAmount, MixMatch, VoidReason) VALUES ('F2', @t, '5000002', GETDATE(), 1, 2.5, 'Tea', 1, 0, 0, 0, 0, 0, 0)")
         cfg.Append_Config_Value("TillLinks", "Item", "1,1," & TillId.ToString)
 
         MinoLin.Beltarix.Push_Failed_Records(False)
 
-        Assert.Equal("F1", Trim(Scalar("MinoLinFailed", "SELECT RecordKey FROM Touch_Plu_Sales_Input_V4")))
+        Assert.Equal(1, Scalar("MinoLinFailed", "SELECT COUNT(*) FROM Touch_Plu_Sales_Input_V4 WHERE RecordKey='F1'"))
+        ' F3 reached the server in an earlier run; only its failed copy goes.
         Assert.Equal("F2", Trim(Scalar("MinoLinFailed", "SELECT RecordKey FROM Failed_Touch_Plu_Sales")))
+        Assert.Equal(1, Scalar("MinoLinFailed", "SELECT COUNT(*) FROM Failed_Touch_Plu_Sales"))
     End Sub
 
     <Fact>
