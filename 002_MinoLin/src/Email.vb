@@ -53,13 +53,13 @@ Module Email
         If FailedItems <> "" Then
             Load_Addresses()
 
-            Dim cess As New uk.co.obrimex.reg.MailService
+            Dim MailSvc As New uk.co.obrimex.reg.MailService
             Try
                 ' One message per address through the mail service, as Test sends, headed with the
                 ' site and till the failed lines came from.
                 Dim strSite As String = Beltarix.Get_Email_Id()
                 For i = 0 To addresses.Length - 1
-                    cess.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", addresses(i), "Failed PLU Sales Notification", strSite & vbCrLf & vbCrLf & FailedItems, False)
+                    MailSvc.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", addresses(i), "Failed PLU Sales Notification", strSite & vbCrLf & vbCrLf & FailedItems, False)
                 Next
             Catch ex As Exception
                 Log.Write_Log("Failed to send notification email")
@@ -70,11 +70,11 @@ Module Email
 
     Public Sub Send_Email_Load_Error(ByVal errormessage As String, ByVal filename As String)
         Load_Addresses()
-        Dim cess As New uk.co.obrimex.reg.MailService
+        Dim MailSvc As New uk.co.obrimex.reg.MailService
         Try
             Dim strSite As String = Beltarix.Get_Email_Id()
             For i = 0 To addresses.Length - 1
-                cess.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", addresses(i), "Local Data Store Load Error", strSite & vbCrLf & vbCrLf & "The local data store could not be loaded and was moved to " & filename & vbCrLf & "Error: " & errormessage, False)
+                MailSvc.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", addresses(i), "Local Data Store Load Error", strSite & vbCrLf & vbCrLf & "The local data store could not be loaded and was moved to " & filename & vbCrLf & "Error: " & errormessage, False)
             Next
         Catch ex As Exception
             Log.Write_Log("Failed to send notification email")
@@ -132,10 +132,10 @@ Module Email
     End Function
 
     Public Sub Test()
-        Dim cess As New uk.co.obrimex.reg.MailService
+        Dim MailSvc As New uk.co.obrimex.reg.MailService
         Dim success As String
         Try
-            success = cess.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", "developer@vendor.example", "Test Email Message", "This is a test email message to check if the service is working", False)
+            success = MailSvc.sendmail("MAIL_SERVICE_KEY", "helpdesk@vendor.example", "developer@vendor.example", "Test Email Message", "This is a test email message to check if the service is working", False)
             Application.DoEvents()
         Catch ex As Exception
             Log.Write_Log("Failed to send notification email")

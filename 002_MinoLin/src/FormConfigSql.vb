@@ -88,11 +88,11 @@ Public Class FormConfigSql
     Private Sub Refresh_Server_List()
 
         Dim sel_str As String
-        Dim csig As Cursor
+        Dim oldCursor As Cursor
 
         sel_str = comboServer.Text
 
-        csig = Me.Cursor
+        oldCursor = Me.Cursor
         Me.Cursor = Cursors.WaitCursor
         bLoading = True
 
@@ -120,7 +120,7 @@ Public Class FormConfigSql
             End If
         Next row
 
-        Me.Cursor = csig
+        Me.Cursor = oldCursor
         bLoading = False
     End Sub
 
@@ -130,11 +130,11 @@ Public Class FormConfigSql
         Dim con As SqlClient.SqlConnection
         Dim comm As SqlClient.SqlCommand
         Dim dreader As SqlClient.SqlDataReader
-        Dim csig As Cursor
+        Dim oldCursor As Cursor
 
         sel_str = comboDatabase.Text
 
-        csig = Me.Cursor
+        oldCursor = Me.Cursor
         Me.Cursor = Cursors.WaitCursor
         bLoading = True
 
@@ -187,7 +187,7 @@ Public Class FormConfigSql
             End If
         End Try
 
-        Me.Cursor = csig
+        Me.Cursor = oldCursor
         bLoading = False
     End Sub
 
@@ -202,9 +202,9 @@ Public Class FormConfigSql
     End Sub
 
     Private Function Test_Connection() As Boolean
-        Dim csig As Cursor
+        Dim oldCursor As Cursor
 
-        csig = Me.Cursor
+        oldCursor = Me.Cursor
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim csb As New SqlConnectionStringBuilder
@@ -227,14 +227,14 @@ Public Class FormConfigSql
                 conBeltarix.Dispose()
             End Using
 
-            Me.Cursor = csig
+            Me.Cursor = oldCursor
             Return True
 
         Catch exc As Exception
         End Try
 
         ' Reached only when the connection failed. The exception detail is not shown.
-        Me.Cursor = csig
+        Me.Cursor = oldCursor
         Return False
     End Function
 
