@@ -44,7 +44,7 @@ Partial Module Beltarix
             cmdEODInsert.Parameters("@dtLastedit").Value = dr("dtlastedit")
             cmdEODInsert.Parameters("@cEodId").Value = dr("cEodId")
             cmdEODInsert.Parameters("@dDated").Value = dr("ddated")
-            Dim iRet As Integer = cmdEODInsert.ExecuteNonQuery
+            cmdEODInsert.ExecuteNonQuery()
             lSuccess = True
         Catch sex As SqlException
             Application.DoEvents()
@@ -94,7 +94,7 @@ Partial Module Beltarix
             cmdOperatorTimeAndAttendance.Parameters("@LAUTOOFF").Value = dr("LAUTOOFF")
             cmdOperatorTimeAndAttendance.Parameters("@DTLASTEDIT").Value = dr("DTLASTEDIT")
 
-            Dim iRet As Integer = cmdOperatorTimeAndAttendance.ExecuteNonQuery
+            cmdOperatorTimeAndAttendance.ExecuteNonQuery()
             lSuccess = True
         Catch sex As SqlException
             Application.DoEvents()

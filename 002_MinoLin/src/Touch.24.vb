@@ -12,9 +12,8 @@ Partial Module Touch
     Public Function Process_PluAlt_Records(ByRef dt As DataTable, Barcode As String) As Object
         'delete all records first, then insert what we got      
         cmdAltDelete.Parameters("mastersku").Value = UCase(Barcode).Trim
-        Dim rows As Integer
         Try
-            rows = cmdAltDelete.ExecuteScalar
+            cmdAltDelete.ExecuteScalar()
         Catch ex As Exception
             Log.Write_Log("Failed to execute delete command for barcode '" & Barcode & "' Error=" & ex.Message)
             Return False
@@ -32,7 +31,7 @@ Partial Module Touch
                 cmdAltInsert.Parameters("dtlastEDIT").Value = Date.Now
                 cmdAltInsert.Parameters("cuniqueid").Value = dr("cuniqueid")
                 Try
-                    rows = cmdAltInsert.ExecuteScalar
+                    cmdAltInsert.ExecuteScalar()
                 Catch ex As Exception
                     Log.Write_Log("Failed to execute insert command for line " & i.ToString & "' Error=" & ex.Message)
                     ' Earlier inserted rows stay, and the old alternates are already deleted.

@@ -50,7 +50,7 @@ Partial Module Touch
                     cmdDeptButtonUpdate.Parameters("nwidth").Value = dr("nwidth")
                     cmdDeptButtonUpdate.Parameters("ctheme").Value = dr("ctheme")
                     cmdDeptButtonUpdate.Parameters("nbuttonno").Value = dr("nbuttonno")
-                    Dim lastchange As Object = cmdDeptButtonUpdate.ExecuteScalar()
+                    cmdDeptButtonUpdate.ExecuteScalar()
                 Catch ex As Exception
                     ' There is no sleep between attempts. DoEvents lets the form process pending
                     ' messages, and the next attempt starts at once.
@@ -79,7 +79,7 @@ Partial Module Touch
                     cmdDeptButtonInsert.Parameters("nwidth").Value = dr("nwidth")
                     cmdDeptButtonInsert.Parameters("ctheme").Value = dr("ctheme")
                     cmdDeptButtonInsert.Parameters("nbuttonno").Value = dr("nbuttonno")
-                    Dim lastchange As Object = cmdDeptButtonInsert.ExecuteScalar()
+                    cmdDeptButtonInsert.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
@@ -134,7 +134,7 @@ Partial Module Touch
                     cmdChargeUpdate.Parameters("nwidth").Value = dr("nwidth")
                     cmdChargeUpdate.Parameters("ctheme").Value = dr("ctheme")
                     cmdChargeUpdate.Parameters("nbuttonno").Value = dr("nbuttonno")
-                    Dim lastchange As Object = cmdChargeUpdate.ExecuteScalar()
+                    cmdChargeUpdate.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
@@ -161,7 +161,7 @@ Partial Module Touch
                     cmdChargeInsert.Parameters("nwidth").Value = dr("nwidth")
                     cmdChargeInsert.Parameters("ctheme").Value = dr("ctheme")
                     cmdChargeInsert.Parameters("nbuttonno").Value = dr("nbuttonno")
-                    Dim lastchange As Object = cmdChargeInsert.ExecuteScalar()
+                    cmdChargeInsert.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
@@ -202,7 +202,7 @@ Partial Module Touch
                 cmdTitleUpdate.Parameters.AddWithValue("nnobuttons", dr("NNOBUTTONS"))
                 ' PageNo counts from 0 and RECNO() counts from 1, so page 0 updates record 1.
                 cmdTitleUpdate.Parameters.AddWithValue("recno", dr("PAGENO") + 1)
-                Dim lastchange As Object = cmdTitleUpdate.ExecuteScalar()
+                cmdTitleUpdate.ExecuteScalar()
             Catch ex As Exception
                 Application.DoEvents()
                 retries -= 1
@@ -234,7 +234,7 @@ Partial Module Touch
                     cmdTitleUpdateNew.Parameters("lactive").Value = dr("lactive")
                     ' Same PageNo + 1 mapping as the RECNO() update, so page 0 is screen 1.
                     cmdTitleUpdateNew.Parameters("Nscreenno").Value = dr("PageNo") + 1
-                    Dim lastchange As Object = cmdTitleUpdateNew.ExecuteScalar()
+                    cmdTitleUpdateNew.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
@@ -252,7 +252,7 @@ Partial Module Touch
                     ' A new unique id is made only when the screen is inserted. The update branch
                     ' leaves an existing id unchanged.
                     cmdTitleInsertNew.Parameters("Cuniqueid").Value = Create_Foxpro_Guid()
-                    Dim lastchange As Object = cmdTitleInsertNew.ExecuteScalar()
+                    cmdTitleInsertNew.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
@@ -296,7 +296,7 @@ Partial Module Touch
                     ' dlastedit is the local time of this write, not a value from the web service
                     ' record.
                     cmdOpenPriceUpdate.Parameters("dlastedit").Value = Date.Now
-                    Dim lastchange As Object = cmdOpenPriceUpdate.ExecuteScalar()
+                    cmdOpenPriceUpdate.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
@@ -311,7 +311,7 @@ Partial Module Touch
                     cmdOpenPriceInsert.Parameters("pri_len").Value = dr("pri_len")
                     cmdOpenPriceInsert.Parameters("dlastedit").Value = Date.Now
                     cmdOpenPriceInsert.Parameters("cuniqueid").Value = UCase(dr("Cuniqueid"))
-                    Dim lastchange As Object = cmdOpenPriceInsert.ExecuteScalar()
+                    cmdOpenPriceInsert.ExecuteScalar()
                 Catch ex As Exception
                     Application.DoEvents()
                     retries -= 1
