@@ -11,7 +11,7 @@ Public Class DataSetTests
         Assert.False(MinoLin.Beltarix.Add_Sales_Record("T1", sold, "PLU1", 2D, 3.5D, "Cola", "1", 0, 0D, 0, 0D, 0, "", "", "", "OP1", "K1", "TX1", 0))
         Assert.True(MinoLin.Beltarix.Add_Transaction_Record("T1", sold, 1, 2D, 7D, "K2", "TX1"))
         Assert.True(MinoLin.Beltarix.Add_Operator_Record("T1", sold, 1, 2D, 7D, "OP1", "K3", "TX1"))
-        ' Saved as Beltarix.6.vb saves it, loaded by start-up's Load_LocalCopy into a new DataSet2.
+        ' Saved as Beltarix.SalesPush.vb saves it, loaded by start-up's Load_LocalCopy into a new DataSet2.
         MinoLin.GlobalData.GlobalDataPath = Path.Combine(Path.GetTempPath(), "store-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(MinoLin.GlobalData.GlobalDataPath)
         MinoLin.GlobalData.LocalCopy.WriteXml(MinoLin.GlobalData.GlobalDataPath & "\LocalDataStore.xml")
