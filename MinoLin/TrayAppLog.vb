@@ -164,8 +164,8 @@ Module TrayAppLog
 
             ' Defaults are priority 1 and on-stop False. A stored value that CInt or CBool cannot
             ' convert throws, and the outer Catch skips the whole update.
-            Dim priority As Integer = CInt(GlobalData.cfgSettings.Read_Coded_Value("UPDATES/PRIORITY", CStr(1)))
-            Dim osManagement As Boolean = CBool(GlobalData.cfgSettings.Read_Coded_Value("STATUS/ONSTOP", CStr(False)))
+            Dim priority As Integer = CInt(GlobalData.cfgSettings.Read_Coded_Value("UPDATES/PRIORITY", "1"))
+            Dim osManagement As Boolean = CBool(GlobalData.cfgSettings.Read_Coded_Value("STATUS/ONSTOP", "False"))
             Dim mVersionNo As String = String.Format("{0}.{1}.{2}.{3}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build, My.Application.Info.Version.MinorRevision)
 
             If GlobalData.cfgSettings.Read_Config_Value("Logging/TrayApplog", 0) = 1 Then
@@ -243,8 +243,8 @@ Module TrayAppLog
                         mTillCode, _
                         mVersionNo, _
                         mMSInfo, _
-                        CInt(GlobalData.cfgSettings.Read_Coded_Value("UPDATES/PRIORITY", CStr(1))), _
-                        CBool(GlobalData.cfgSettings.Read_Coded_Value("STATUS/ONSTOP", CStr(False))))
+                        CInt(GlobalData.cfgSettings.Read_Coded_Value("UPDATES/PRIORITY", "1")), _
+                        CBool(GlobalData.cfgSettings.Read_Coded_Value("STATUS/ONSTOP", "False")))
 
 
                 If logUpdate.Result < 0 Then
