@@ -241,10 +241,7 @@ Module AutoUpdate
             Return True
 
         Catch ex As Exception
-            ' The log may already be closed for the setup, so it is opened again to record why.
-            Log.Close_Log()
-            Log.Open_Log()
-            Log.Write_Log("Failed to apply update: " & ex.Message)
+            Log_Update_Failure(ex)
 
         End Try
 
@@ -284,10 +281,7 @@ Module AutoUpdate
             Return True
 
         Catch ex As Exception
-            ' The log may already be closed for the setup, so it is opened again to record why.
-            Log.Close_Log()
-            Log.Open_Log()
-            Log.Write_Log("Failed to apply update: " & ex.Message)
+            Log_Update_Failure(ex)
 
         End Try
 
@@ -326,16 +320,22 @@ Module AutoUpdate
             Return True
 
         Catch ex As Exception
-            ' The log may already be closed for the setup, so it is opened again to record why.
-            Log.Close_Log()
-            Log.Open_Log()
-            Log.Write_Log("Failed to apply update: " & ex.Message)
+            Log_Update_Failure(ex)
 
         End Try
 
         Return False
 
     End Function
+
+    ' The log may already be closed for the setup, so it is opened again to record why.
+    Private Sub Log_Update_Failure(ByVal ex As Exception)
+
+        Log.Close_Log()
+        Log.Open_Log()
+        Log.Write_Log("Failed to apply update: " & ex.Message)
+
+    End Sub
 
     ' Converts version number into an integer for comparison
     Private Function Decode_Version(ByVal source As String) As Int64
