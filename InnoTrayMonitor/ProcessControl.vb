@@ -26,7 +26,7 @@ Module ProcessControl
     End Sub
 
     ''' <summary>
-    ''' When no match is found this already calls Start_Process before returning False.
+    ''' Only checks: the caller starts the tray program when this returns False.
     ''' </summary>
     Function Check_Tray() As Boolean
         Dim tray_is_running As Object
@@ -36,8 +36,6 @@ Module ProcessControl
         If tray_is_running = True Then
             Return True
         End If
-
-        Start_Process()
 
         Return False
     End Function

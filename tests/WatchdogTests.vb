@@ -15,8 +15,8 @@ Public Class WatchdogTests
         Dim folder As String = Path.Combine(Path.GetTempPath(), "watchdog-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
         File.Copy(GetType(InnoTrayMonitor.Form1).Assembly.Location, folder & "/InnoTrayMonitor.exe")
-        ' MinoLin.exe beside the watchdog: a script that leaves the path it was started by.
-        File.WriteAllText(folder & "/MinoLin.exe", "#!/bin/sh" & vbLf & "echo ""$0"" > """ & folder & "/started""" & vbLf)
+        ' MinoLin.exe beside the watchdog: a script that adds the path it was started by, a line a start.
+        File.WriteAllText(folder & "/MinoLin.exe", "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & folder & "/started""" & vbLf)
         Process.Start("chmod", "+x """ & folder & "/MinoLin.exe""").WaitForExit()
         Dim before As Integer = Read_Monitor_Log().Length
 
@@ -28,7 +28,8 @@ Public Class WatchdogTests
                 waited += 250
             Loop
             Assert.True(File.Exists(folder & "/started"), "MinoLin.exe was not started")
-            ' A path Mono can take MinoLin's own folder from.
+            ' Started once, by a path Mono can take MinoLin's own folder from.
+            Threading.Thread.Sleep(1000)
             Assert.Equal(folder & "/MinoLin.exe", File.ReadAllText(folder & "/started").Trim)
             Assert.Contains("Tray app not running", Read_Monitor_Log().Substring(before))
             Assert.True(Directory.Exists(DataPath & "/Logs") AndAlso Directory.Exists(DataPath & "/Failed") AndAlso Directory.Exists(DataPath & "/Complete"))
