@@ -78,10 +78,10 @@ Partial Module Touch
         System.IO.File.Move("C:\Touch\Beltarix\Livefeed\" & filename, GlobalDataPath + "\Failed\" & filename)
     End Sub
     Private Sub Copy_File_To_MSM(filename As String)
-        ' Copies only when MSMfolder compares greater than "\LIVEFEED" as a string and is not the
+        ' Copies only when an MSM folder is set (MSMfolder is more than "\LIVEFEED") and is not the
         ' live feed folder. If it were the live feed folder, the delete below would remove the
         ' source file before the copy.
-        If Not ((MSMfolder > "\LIVEFEED") And (UCase(MSMfolder) <> "C:\TOUCH\BELTARIX\LIVEFEED")) Then Return
+        If Not ((MSMfolder <> "\LIVEFEED") And (UCase(MSMfolder) <> "C:\TOUCH\BELTARIX\LIVEFEED")) Then Return
         If System.IO.File.Exists(MSMfolder & "\" & filename) Then
             System.IO.File.Delete(MSMfolder & "\" & filename)
         End If

@@ -67,7 +67,7 @@ Public Class TouchTests
         Dim saved As String = Environment.CurrentDirectory
         ' C:\Touch\Beltarix\Livefeed maps to C:/Touch/Beltarix/Livefeed under the current folder.
         Directory.CreateDirectory(folder & "/C:/Touch/Beltarix/Livefeed")
-        Directory.CreateDirectory(folder & "/msm/LIVEFEED")
+        Directory.CreateDirectory(folder & "/M:/MSM/LIVEFEED")
         File.WriteAllText(folder & "/C:/Touch/Beltarix/Livefeed/IS1005-012.dbf", "sales")
         Environment.CurrentDirectory = folder
         Try
@@ -77,12 +77,12 @@ Public Class TouchTests
             ' The live feed itself: no copy, and the file stays where it is.
             MinoLin.IniFile.MSMfolder = "c:\touch\beltarix\livefeed"
             Call_Private("Copy_File_To_MSM", "IS1005-012.dbf")
-            Assert.Empty(Directory.GetFiles(folder & "/msm/LIVEFEED"))
+            Assert.Empty(Directory.GetFiles(folder & "/M:/MSM/LIVEFEED"))
             Assert.True(File.Exists(folder & "/C:/Touch/Beltarix/Livefeed/IS1005-012.dbf"))
 
-            MinoLin.IniFile.MSMfolder = "msm\LIVEFEED"
+            MinoLin.IniFile.MSMfolder = "M:\MSM\LIVEFEED"
             Call_Private("Copy_File_To_MSM", "IS1005-012.dbf")
-            Assert.Equal("sales", File.ReadAllText(folder & "/msm/LIVEFEED/IS1005-012.dbf"))
+            Assert.Equal("sales", File.ReadAllText(folder & "/M:/MSM/LIVEFEED/IS1005-012.dbf"))
             Assert.True(File.Exists(folder & "/C:/Touch/Beltarix/Livefeed/IS1005-012.dbf"))
         Finally
             Environment.CurrentDirectory = saved
