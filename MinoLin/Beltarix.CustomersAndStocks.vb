@@ -274,10 +274,11 @@ Partial Module Beltarix
                     ' 100% because the counter starts at 1. NotifyIcon.Text must stay under 64
                     ' characters or setting it throws; the longest text here is 51.
                     Form1.NotifyIcon1.Text = "Beltarix Pos Integration Processing (Levels) (" & Format(intMaintainStock / dsMaintainStock.Tables("STOCKs").Rows.Count * 100, "0") & "%)"
-                    ' A -1 from the record handler ends the pass early, yet the function still
-                    ' returns True. Only an exception returns False.
+                    ' A -1 from the record handler ends the pass early and returns False, so the
+                    ' job stays queued.
                     If Touch.Process_Stock_Record(dr, intMaintainStock) = -1 Then
-                        Exit For
+                        dsMaintainStock.Dispose()
+                        Return False
                     End If
                     intMaintainStock = intMaintainStock + 1
                 Next
